@@ -1,0 +1,91 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CompC4pt
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtHanswer2 As TextBox
+    Friend WithEvents txtRadias2 As TextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents btnTxt1 As Button
+    Friend WithEvents btnExl1 As Button
+    Friend WithEvents btnAddVal As Button
+    Friend WithEvents cbtxtVdist As ComboBox
+    Friend WithEvents cbTes1 As ComboBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtHanswer1 As TextBox
+    Friend WithEvents txtRadias1 As TextBox
+    Friend WithEvents BtnBack4 As Button
+    Friend WithEvents txtSelbd As TextBox
+    Friend WithEvents txtSelac As TextBox
+    Friend WithEvents txtSelad As TextBox
+    Friend WithEvents txtUnibd As TextBox
+    Friend WithEvents txtUniac As TextBox
+    Friend WithEvents txtUniad As TextBox
+    Friend WithEvents txtDuobd As TextBox
+    Friend WithEvents txtDuoac As TextBox
+    Friend WithEvents txtDuoad As TextBox
+    Friend WithEvents txtCsmbd As TextBox
+    Friend WithEvents txtCsmac As TextBox
+    Friend WithEvents txtCsmad As TextBox
+    Friend WithEvents txtNewbd As TextBox
+    Friend WithEvents txtNewac As TextBox
+    Friend WithEvents txtNewad As TextBox
+    Friend WithEvents txtSelmc As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtSelcd As TextBox
+    Friend WithEvents txtSelbc As TextBox
+    Friend WithEvents txtSelab As TextBox
+    Friend WithEvents txtUnicd As TextBox
+    Friend WithEvents txtUnibc As TextBox
+    Friend WithEvents txtUniab As TextBox
+    Friend WithEvents txtDuocd As TextBox
+    Friend WithEvents txtDuobc As TextBox
+    Friend WithEvents txtDuoab As TextBox
+    Friend WithEvents txtCsmcd As TextBox
+    Friend WithEvents txtCsmbc As TextBox
+    Friend WithEvents txtCsmab As TextBox
+    Friend WithEvents txtNewcd As TextBox
+    Friend WithEvents txtNewbc As TextBox
+    Friend WithEvents txtNewab As TextBox
+    Friend WithEvents btnColChng As Button
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents btnColChng2 As Button
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents SaveFileDialog2 As SaveFileDialog
+    Friend WithEvents btnCreateTmpFile As Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class NewCCurve3Pt
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class NewRCurve3Pt
+    Inherits System.Windows.Forms.Form
+
+End Class

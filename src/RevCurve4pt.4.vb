@@ -1,0 +1,38 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports System.IO
+Imports System.IO.Ports
+Partial Public Class RevCurve4pt
+    Inherits System.Windows.Forms.Form
+
+#Region "  EXPORT DATA TO TEXT FILE "
+
+    Private Sub btnTxt1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTxt1.Click
+        ' An empty txtVm22 is taken to mean Calculate has not run yet. Text of only spaces still
+        ' passes this check.
+        If (txtVm22.Text = "") Then
+            MessageBox.Show(" Please Enter complete data and Click to Calculate ", "Error")
+            Exit Sub
+        Else
+            MessageBox.Show("While Saving File, Please put File Extension as .txt", "Wait!")
+            SaveFileDialog1.ShowDialog()
+        End If
+    End Sub
+
+#End Region
+
+#Region "  EXPORT DATA TO EXCEL   "
+
+    Private Sub btnExl1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExl1.Click
+        ' This uses the same gate as the text export, so neither export runs before a calculation.
+        If (txtVm22.Text = "") Then
+            MessageBox.Show(" Please Enter Complete Data and Click to Calculate ", "Error")
+            Exit Sub
+        Else
+            ' The export is only started here through Timer1. It is not carried out in this
+            ' handler.
+            Timer1.Start()
+        End If
+    End Sub
+#End Region
+
+End Class
