@@ -10,8 +10,8 @@ Public Class MainForm3Pt
     End Sub
 
     Private Sub BtnCwoTr_Click(sender As Object, e As EventArgs)
-        Form31.Visible = True
-        Form31.Show()
+        CwoTr3Pt.Visible = True
+        CwoTr3Pt.Show()
         Me.Hide()
     End Sub
 

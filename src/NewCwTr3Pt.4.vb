@@ -314,4 +314,15 @@ Partial Public Class NewCwTr3Pt
 
     End Sub
 
+    Private Sub releaseObject(ByVal obj As Object)
+        'Try to release and clean the created Excel Handle
+        Try
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(obj)
+            obj = Nothing
+        Catch ex As Exception
+            obj = Nothing
+        Finally
+            GC.Collect()
+        End Try
+    End Sub
 End Class
