@@ -105,8 +105,8 @@ Public Class Ccurve
         Dim sw As IO.StreamWriter
         ' The old file is deleted first, so appending to the new one writes only this calculation.
         ' The Else branch creates C:\Tempp before opening the file in it.
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\CompoundCurveVersine.txt") Then
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/CompoundCurveVersine.txt")
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\CompoundCurveVersine.txt") Then
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\CompoundCurveVersine.txt")
             sw = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CompoundCurveVersine.txt", True)
         Else
             My.Computer.FileSystem.CreateDirectory("c:\Tempp")

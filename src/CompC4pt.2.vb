@@ -176,8 +176,8 @@ Partial Public Class CompC4pt
         Dim fOut As StreamWriter
         ' The old file is deleted so that opening in append mode starts on an empty file. Each
         ' click therefore leaves only this run's output.
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\CompoundCurve4pt.txt") Then
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/CompoundCurve4pt.txt")
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\CompoundCurve4pt.txt") Then
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\CompoundCurve4pt.txt")
             fOut = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CompoundCurve4pt.txt", True)
 
 

@@ -18,15 +18,13 @@ Partial Public Class CompC4pt
             Try
                 Me.btnExl1.Text = "Please Wait......"
                 'Check file exists
-                If My.Computer.FileSystem.FileExists("C:\\Tempp\\Sample.xlsx") Then
+                If My.Computer.FileSystem.FileExists("C:\Tempp\Sample.xlsx") Then
                     'Delete file if exists
                     MessageBox.Show("File exists")
 
-                    ' VB strings have no escapes, so the check above holds doubled backslashes and
-                    ' this line uses forward slashes. Windows resolves all three to the file
-                    ' SaveAs writes later. Deleting it lets SaveAs create a fresh file at that
-                    ' path.
-                    My.Computer.FileSystem.DeleteFile("C:/Tempp/Sample.xlsx")
+                    ' The check, this delete and SaveAs below name the same file. Deleting it
+                    ' lets SaveAs create a fresh file at that path.
+                    My.Computer.FileSystem.DeleteFile("C:\Tempp\Sample.xlsx")
                     MessageBox.Show("File deleted")
                     'Recreate directory
                     My.Computer.FileSystem.CreateDirectory("c:\Tempp")

@@ -162,10 +162,9 @@ Public Class CwoTr3Pt
             If cbChodSel.SelectedIndex = 0 Then
                 Dim Writer As System.IO.StreamWriter
                 ' Deleting first matters because the writer opens in append mode; without it a
-                ' second calculation would add its rows after the old ones. The doubled and
-                ' forward slashes all name the same file on Windows.
-                If My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithoutTransitionVersine.txt") Then
-                    My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithoutTransitionVersine.txt")
+                ' second calculation would add its rows after the old ones.
+                If My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithoutTransitionVersine.txt") Then
+                    My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithoutTransitionVersine.txt")
                     Writer = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithoutTransitionVersine.txt", True)
                 Else
                     My.Computer.FileSystem.CreateDirectory("c:\Tempp")
@@ -359,8 +358,8 @@ Public Class CwoTr3Pt
                 Dim Writer As System.IO.StreamWriter
                 ' Same file handling as the B,C,D branch; the file is rewritten on every
                 ' calculation.
-                If My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithoutTransitionVersine.txt") Then
-                    My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithoutTransitionVersine.txt")
+                If My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithoutTransitionVersine.txt") Then
+                    My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithoutTransitionVersine.txt")
                     Writer = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithoutTransitionVersine.txt", True)
                 Else
                     My.Computer.FileSystem.CreateDirectory("c:\Tempp")

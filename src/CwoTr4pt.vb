@@ -163,10 +163,10 @@ Public Class CwoTr4pt
         End Try
         '------------------------checking file-------------------------
         Dim sw As StreamWriter
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithoutTransitionsVersine4pt.txt") Then
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithoutTransitionsVersine4pt.txt") Then
             ' Deleting first makes the append-mode writer start on an empty file, so each run
             ' replaces the previous output instead of adding to it.
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithoutTransitionsVersine4pt.txt")
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithoutTransitionsVersine4pt.txt")
             sw = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithoutTransitionsVersine4pt.txt", True)
         Else
             ' CreateDirectory raises no error when the folder already exists. The file name is

@@ -144,9 +144,9 @@ Public Class Form21
         End Try
 
         'Text file, region X, P, Y
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithTransitionsVersine.txt") Then
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithTransitionsVersine.txt") Then
             ' The old file is deleted first, so the append writer starts an empty file each run.
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithTransitionsVersine.txt")
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithTransitionsVersine.txt")
 
             myStreamWriter = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithTransitionsVersine.txt", True)
 

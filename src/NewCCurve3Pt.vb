@@ -161,8 +161,8 @@ Partial Public Class NewCCurve3Pt
             ' The report is rebuilt on each click. Deleting the old file first means the
             ' append-mode writer starts from an empty file.
             Dim contentfile As IO.StreamWriter
-            If My.Computer.FileSystem.FileExists("C:\\Tempp\\CompoundCurveVersine.txt") Then
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/CompoundCurveVersine.txt")
+            If My.Computer.FileSystem.FileExists("C:\Tempp\\CompoundCurveVersine.txt") Then
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\CompoundCurveVersine.txt")
                 contentfile = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CompoundCurveVersine.txt", True)
             Else
                 ' Creates C:\Tempp when it is missing so the writer can open the file.
@@ -447,8 +447,8 @@ Partial Public Class NewCCurve3Pt
 
         Else
             Dim contentfile As IO.StreamWriter
-            If My.Computer.FileSystem.FileExists("C:\\Tempp\\CompoundCurveVersine.txt") Then
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/CompoundCurveVersine.txt")
+            If My.Computer.FileSystem.FileExists("C:\Tempp\\CompoundCurveVersine.txt") Then
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\CompoundCurveVersine.txt")
                 contentfile = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CompoundCurveVersine.txt", True)
             Else
                 My.Computer.FileSystem.CreateDirectory("c:\Tempp")

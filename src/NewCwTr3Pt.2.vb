@@ -253,10 +253,10 @@ Partial Public Class NewCwTr3Pt
             ''''Bigger Value in the Front'''''
             Dim DelFile As System.IO.StreamWriter
             ' The path is fixed, and the report and TextBox1 both depend on it.
-            If (My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithTransitionsVersine.txt")) Then
+            If (My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithTransitionsVersine.txt")) Then
                 ' The old file is deleted, so opening in append mode afterwards still starts an
                 ' empty report on each click.
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithTransitionsVersine.txt")
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithTransitionsVersine.txt")
                 DelFile = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithTransitionsVersine.txt", True)
             Else
                 ' CreateDirectory does nothing if the directory already exists.
@@ -901,8 +901,8 @@ Partial Public Class NewCwTr3Pt
 
             ''''Bigger Value in the Front'''''
             Dim DelFile As System.IO.StreamWriter
-            If (My.Computer.FileSystem.FileExists("C:\\Tempp\\CurveWithTransitionsVersine.txt")) Then
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/CurveWithTransitionsVersine.txt")
+            If (My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithTransitionsVersine.txt")) Then
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\CurveWithTransitionsVersine.txt")
                 DelFile = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\CurveWithTransitionsVersine.txt", True)
 
             Else

@@ -308,10 +308,9 @@ Partial Public Class NewRCurve3Pt
             ' leaves the click handler with the exception.
             Dim FILEWRITER As System.IO.StreamWriter
             ' Each run starts a fresh report: an existing file is deleted, and the writer then
-            ' appends to a new, empty file. The differing separator and case spellings all
-            ' name the same file.
-            If My.Computer.FileSystem.FileExists("C:\\Tempp\\ReverseCurveVersine.txt") Then
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/ReverseCurveVersine.txt")
+            ' appends to a new, empty file.
+            If My.Computer.FileSystem.FileExists("C:\Tempp\\ReverseCurveVersine.txt") Then
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\ReverseCurveVersine.txt")
                 FILEWRITER = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\ReverseCurveVersine.txt", True)
             Else
                 ' CreateDirectory does nothing when the folder already exists.
@@ -1819,8 +1818,8 @@ Partial Public Class NewRCurve3Pt
             ' txtSelbd as the span and txtSelac replaces txtSelbc as the multiplier, and the
             ' end distances add txtSelad to the transition length.
             Dim FILEWRITER As System.IO.StreamWriter
-            If My.Computer.FileSystem.FileExists("C:\\Tempp\\ReverseCurveVersine.txt") Then
-                My.Computer.FileSystem.DeleteFile("C:/Tempp/ReverseCurveVersine.txt")
+            If My.Computer.FileSystem.FileExists("C:\Tempp\\ReverseCurveVersine.txt") Then
+                My.Computer.FileSystem.DeleteFile("C:\Tempp\\ReverseCurveVersine.txt")
                 FILEWRITER = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\ReverseCurveVersine.txt", True)
             Else
                 My.Computer.FileSystem.CreateDirectory("c:\Tempp")

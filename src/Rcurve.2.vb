@@ -177,10 +177,9 @@ Partial Public Class Rcurve
 
 
         ' The report is rebuilt from scratch on each click. The old file is deleted first, so
-        ' opening with append set still starts an empty file. Windows folds the doubled and
-        ' forward slashes in these spellings, so all of them name the same file.
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\ReverseCurveVersine.txt") Then
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/ReverseCurveVersine.txt")
+        ' opening with append set still starts an empty file.
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\ReverseCurveVersine.txt") Then
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\ReverseCurveVersine.txt")
             CurveFiww = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\ReverseCurveVersine.txt", True)
         Else
             ' Creating a folder that already exists is not an error, so this branch also

@@ -237,8 +237,8 @@ Partial Public Class RevCurve4pt
 
         ' An existing report is deleted first. The writer opens in append mode, so without the
         ' delete each run would add to the previous report.
-        If My.Computer.FileSystem.FileExists("C:\\Tempp\\ReverseCurveVersine4pt.txt") Then
-            My.Computer.FileSystem.DeleteFile("C:/Tempp/ReverseCurveVersine4pt.txt")
+        If My.Computer.FileSystem.FileExists("C:\Tempp\\ReverseCurveVersine4pt.txt") Then
+            My.Computer.FileSystem.DeleteFile("C:\Tempp\\ReverseCurveVersine4pt.txt")
             sw = My.Computer.FileSystem.OpenTextFileWriter("C:\Tempp\\ReverseCurveVersine4pt.txt", True)
         Else
             ' Reached only when the file is missing. CreateDirectory does nothing if the
