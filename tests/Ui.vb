@@ -61,11 +61,20 @@ Friend Module Ui
         Return path
     End Function
 
-    ''' <summary>The rows of a report or an export that start with the label, as (distance, value) text.</summary>
-    Friend Function Rows(text As String, label As String) As List(Of String)
-        Return text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries) _
+    ''' <summary>The report's rows whose area starts with the label (" X1 ..."), as "distance value".</summary>
+    Friend Function Rows(report As String, label As String) As List(Of String)
+        Return report.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries) _
             .Where(Function(l) l.Trim().StartsWith(label)) _
             .Select(Function(l) String.Join(" ", l.Split({" "c, vbTab(0)}, StringSplitOptions.RemoveEmptyEntries).Skip(1))) _
+            .ToList()
+    End Function
+
+    ''' <summary>An export's rows that hold numbers in the column (0 = A) and the next, as "distance value".</summary>
+    Friend Function Pairs(sheet As String, column As Integer) As List(Of String)
+        Return sheet.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries) _
+            .Select(Function(l) l.Split(vbTab(0))) _
+            .Where(Function(c) c.Length > column + 1 AndAlso IsNumeric(c(column)) AndAlso IsNumeric(c(column + 1))) _
+            .Select(Function(c) c(column) & " " & c(column + 1)) _
             .ToList()
     End Function
 
