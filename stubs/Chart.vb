@@ -1,8 +1,4 @@
 ' Replaces System.Windows.Forms.DataVisualization.Charting: Mono's version is unimplemented (Chart.BeginInit throws NotImplementedException) and no package provides it for net48; this is a minimal line chart covering only what src/ uses.
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Globalization
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 

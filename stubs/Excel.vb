@@ -1,9 +1,6 @@
 ' Stand-in for Microsoft.Office.Interop.Excel: Excel can't be had here (no COM); a small in-memory sheet that SaveAs writes as tab-separated text.
 ' Only the members the forms call are here. Column widths, alignment, font colour and merges are
 ' stored on the sheet but never drawn.
-Imports System.Collections.Generic
-Imports System.IO
-Imports System.Linq
 
 Namespace Microsoft.Office.Interop.Excel
 
