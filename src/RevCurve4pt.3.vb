@@ -167,6 +167,7 @@ Partial Public Class RevCurve4pt
 
             If (CDec(txtTran12.Text) < 25 Or CDec(txtTran12.Text) > 200) Then
                 MessageBox.Show("Value of Transition 12 Should be Between 25 to 200", "Error")
+                Exit Sub
             End If
 
             If (txtRadias2.Text = "") Then

@@ -35,4 +35,36 @@ Partial Public Class RevCurve4pt
     End Sub
 #End Region
 
+#Region "  COLOURS AND TEXT FILE   "
+
+    Private Sub btnColChng_Click(sender As Object, e As EventArgs) Handles btnColChng.Click
+        Dim bckcol As New ColorDialog
+        ' Cancelling keeps the current colour.
+        If bckcol.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Me.BackColor = bckcol.Color
+        End If
+    End Sub
+
+    Private Sub btnColChng2_Click(sender As Object, e As EventArgs) Handles btnColChng2.Click
+        Dim fntcol As New ColorDialog
+        If fntcol.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' The form's ForeColor reaches only controls without their own ForeColor.
+            Me.ForeColor = fntcol.Color
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs only after the user confirms a file name in the dialog that btnTxt1_Click opens, so
+    ''' cancelling writes nothing.
+    ''' </summary>
+    Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
+        ' A StreamWriter given a path overwrites an existing file. Close flushes its buffer, so
+        ' without it the text may never reach the file.
+        Dim objReader As New System.IO.StreamWriter(SaveFileDialog1.FileName)
+        objReader.Write(TextBox1.Text)
+        objReader.Close()
+    End Sub
+
+#End Region
+
 End Class
