@@ -83,38 +83,11 @@ Public Class RevCurve4ptTests
             form.Show()
             form.BackColor = Drawing.Color.Red
             form.ForeColor = Drawing.Color.Red
-            PickingColour(Sub() form.btnColChng.PerformClick())
+            Answering(Sub() form.btnColChng.PerformClick())
             Assert.Equal(Drawing.Color.Black, form.BackColor)
             Assert.Equal(Drawing.Color.Red, form.ForeColor)
-            PickingColour(Sub() form.btnColChng2.PerformClick())
+            Answering(Sub() form.btnColChng2.PerformClick())
             Assert.Equal(Drawing.Color.Black, form.ForeColor)
         End Using
     End Sub
-
-    ''' <summary>Runs the action while a timer clicks OK on the colour dialog it opens.</summary>
-    Private Shared Sub PickingColour(action As Action)
-        Dim timer As New Timer With {.Interval = 200}
-        AddHandler timer.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If f.Modal Then OkButton(f).PerformClick()
-                Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-    End Sub
-
-    Private Shared Function OkButton(parent As Control) As Button
-        For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text = "OK" Then Return DirectCast(c, Button)
-            Dim found = OkButton(c)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 End Class

@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' <summary>
 ''' Test helper: answers the modal dialogs that a handler opens, as a person would. Each message
 ''' box is noted as "caption: text" and closed; a file dialog is saved under the FileName that the
-''' test set before it opened.
+''' test set before it opened; any other dialog (a colour dialog) is answered OK.
 ''' </summary>
 Friend Module Ui
 
@@ -30,8 +30,8 @@ Friend Module Ui
                         seen.Add(f.Text & ": " & CStr(textField.GetValue(f)))
                         f.Close()
                     Else
-                        Dim save = FindButton(f, "Save")
-                        If save IsNot Nothing Then save.PerformClick()
+                        Dim answer = If(FindButton(f, "Save"), FindButton(f, "OK"))
+                        If answer IsNot Nothing Then answer.PerformClick()
                     End If
                 Next
             End Sub
