@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.ComponentModel
 ''' <summary>
 ''' Form computing four-point lining values for a circular curve with a cubic-parabola transition
 ''' at each end. AB, BC and CD come from a preset machine or are entered, and AC, BD and AD are
@@ -112,7 +110,7 @@ Public Class CwithTr4pt
             Exit Sub
         End Try
         '------------------------checking file-------------------------
-        Dim sw As StreamWriter
+        Dim sw As IO.StreamWriter
         If My.Computer.FileSystem.FileExists("C:\Tempp\\CurveWithTransitionsVersine4pt.txt") Then
             ' Deleting first makes the append-mode writer start on an empty file, so each run
             ' replaces the previous output instead of adding to it.
@@ -145,19 +143,16 @@ Public Class CwithTr4pt
         Dim strFilePath As String
         strFilePath = "C:\Tempp\\CurveWithTransitionsVersine4pt.txt"
         If System.IO.File.Exists(strFilePath) Then
-            Dim objStreamReader As New StreamReader(strFilePath)
+            Dim objStreamReader As New IO.StreamReader(strFilePath)
             TextBox1.Text = objStreamReader.ReadToEnd()
             objStreamReader.Close()
         Else
             MessageBox.Show("File Does Not Exist")
         End If
-        ' A new calculation can be exported again.
-        btnExlFile.Text = "Create Excel File"
-        btnExlFile.Enabled = True
     End Sub
 
     ''' <summary>Writes the rows as " X1 ⇥distance⇥⇥value", a blank line between the parts.</summary>
-    Private Sub WriteRows(ByVal sw As StreamWriter, ByVal rows As List(Of Object()))
+    Private Sub WriteRows(ByVal sw As IO.StreamWriter, ByVal rows As List(Of Object()))
         For i As Integer = 0 To rows.Count - 1
             If i > 0 AndAlso CStr(rows(i)(0))(0) <> CStr(rows(i - 1)(0))(0) Then sw.WriteLine(" ")
             sw.WriteLine(" " & rows(i)(0) & " {0}", Chr(9) & rows(i)(1) & Chr(9) & Chr(9) & rows(i)(2))
@@ -257,7 +252,7 @@ Public Class CwithTr4pt
         End If
     End Sub
 
-    Private Sub SaveFileDialog1_FileOk(sender As Object, e As CancelEventArgs) Handles SaveFileDialog1.FileOk
+    Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Dim objReader As New System.IO.StreamWriter(SaveFileDialog1.FileName)
         objReader.Write(TextBox1.Text)
         objReader.Close()

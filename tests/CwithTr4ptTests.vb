@@ -53,9 +53,9 @@ Public Class CwithTr4ptTests
                                  PumpUntil(Function() f.btnExlFile.Text = "Exported to Excel")
                              End Sub)
         Assert.Equal("File Path Location", seen.Single().Split(":"c)(0))
-        Dim cells = File.ReadAllLines(f.SaveFileDialog2.FileName).Skip(4).Select(Function(l) l.Split(vbTab(0))).ToList()
-        Assert.Equal(Table(f.TextBox1.Text, "X", "P1", "Y"), cells.Where(Function(c) c(0) <> "").Select(Function(c) c(0) & " " & c(1)))
-        Assert.Equal(Table(f.TextBox1.Text, "Z", "R1", "W"), cells.Where(Function(c) c(3) <> "").Select(Function(c) c(3) & " " & c(4)))
+        Dim sheet = File.ReadAllText(f.SaveFileDialog2.FileName)
+        Assert.Equal(Table(f.TextBox1.Text, "X", "P1", "Y"), Pairs(sheet, 0))
+        Assert.Equal(Table(f.TextBox1.Text, "Z", "R1", "W"), Pairs(sheet, 3))
     End Sub
 
     <Fact>

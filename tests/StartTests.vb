@@ -15,4 +15,18 @@ Public Class StartTests
         App.MainForm4pt.BtnBack5.PerformClick()
         Assert.True(main.Visible)
     End Sub
+
+    <Fact>
+    Public Sub FourPointMenuOpensItsFormsAndTheyLeadBack()
+        App.MainForm4pt.Show()
+        App.MainForm4pt.btnCwoTr.PerformClick()
+        Assert.True(App.CwoTr4pt.Visible)
+        App.CwoTr4pt.Button1.PerformClick()
+        Assert.True(App.MainForm.Visible)
+        App.MainForm4pt.Show()
+        App.MainForm4pt.btnCcurve.PerformClick()
+        Assert.True(App.CompC4pt.Visible)
+        App.CompC4pt.BtnBack4.PerformClick()
+        Assert.False(App.CompC4pt.Visible)
+    End Sub
 End Class
