@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Public Class CwoTr3PtTests
 
     Private Shared Function Calculated(machine As Integer, radius As String, chord As Integer) As CwoTr3Pt
