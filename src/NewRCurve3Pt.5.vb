@@ -182,13 +182,11 @@ Partial Public Class NewRCurve3Pt
                             XX1 += CDec(cbtxtVdist.Text)
                             ' When the step overshoots Selad, one extra row is written at exactly
                             ' Selad, so the table ends on that point even when the interval does
-                            ' not divide it. After this VSt1X1 holds the distance Selad, not an
-                            ' offset.
+                            ' not divide it.
                             If XX1 > CDec(txtSelad.Text) Then
-                                VSt1X1 = CDec(txtSelad.Text)
-                                tempdiff = CDec(C1) * (VSt1X1 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C1) * ((VSt1X1 - CDec(txtSelcd.Text)) ^ 3))
+                                tempdiff = CDec(C1) * (Verd ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C1) * ((Verd - CDec(txtSelcd.Text)) ^ 3))
                                 If (tempdiff <> VSt1X1) Then
-                                    xlapps.ActiveCell.Range("A3", "B3").Value = {VSt1X1, tempdiff.ToString("0.00")}
+                                    xlapps.ActiveCell.Range("A3", "B3").Value = {Verd, tempdiff.ToString("0.00")}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                 End If
 
@@ -196,15 +194,15 @@ Partial Public Class NewRCurve3Pt
                         End While
 
 
-                        ' If the previous loop ran, VSt1X1 is Selad here, so the red rows grow
-                        ' linearly from it. With Selad = 10, interval 5 and Hv11 = 2, the first
-                        ' red value is 10 + 5·1·2 = 20.
+                        ' VSt1X1 still holds the last stepped offset, so the red rows grow
+                        ' linearly from it. With an offset of 10, interval 5 and Hv11 = 2, the
+                        ' first red value is 10 + 5·1·2 = 20.
                         While XX1 > CDec(txtSelad.Text) And XX1 < tran11
 
                             noofvp += 1
                             Dist1 = VSt1X1 + CDec(cbtxtVdist.Text) * CDec(noofvp) * CDec(txtHv11.Text)
                             ' Red marks the rows from Selad up to tran11. Blue marks the later run
-                            ' up to VSt1X1 + tran11.
+                            ' up to Selad + tran11.
                             xlapps.ActiveCell.Range("A3", "B3").Font.Color = RGB(255, 0, 0)
                             xlapps.ActiveCell.Range("A3", "B3").Value = {XX1, Dist1.ToString("0.00")} ' red color parabola
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
@@ -235,8 +233,8 @@ Partial Public Class NewRCurve3Pt
                         ' X1 counts from zero within this blue run, while XX1 keeps the distance
                         ' from ST1. Pinc1 is computed for X1 before both advance and is written
                         ' beside the advanced XX1.
-                        While XX1 < (VSt1X1 + tran11)
-                            If XX1 <= (VSt1X1 + tran11) Then
+                        While XX1 < (Verd + tran11)
+                            If XX1 <= (Verd + tran11) Then
                                 If (X1 <= CDec(txtSelcd.Text)) Then
 
                                     ' At X1 = 0 this gives the same value as tempvsprg1 in the
@@ -246,10 +244,10 @@ Partial Public Class NewRCurve3Pt
                                 End If
                                 XX1 += CDec(cbtxtVdist.Text)
                                 X1 += CDec(cbtxtVdist.Text)
-                                ' The last blue row is clamped to VSt1X1 + tran11 and always shows
+                                ' The last blue row is clamped to Selad + tran11 and always shows
                                 ' the full H1, then the run ends.
-                                If XX1 > (VSt1X1 + tran11) Then
-                                    XX1 = VSt1X1 + tran11
+                                If XX1 > (Verd + tran11) Then
+                                    XX1 = Verd + tran11
                                     Pinc1 = CDec(txtHanswer1.Text)
                                     tempvsprg1 = 0
                                     xlapps.ActiveCell.Range("A3", "B3").Font.Color = RGB(0, 0, 255)
@@ -371,10 +369,9 @@ Partial Public Class NewRCurve3Pt
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             XX2 += CDec(cbtxtVdist.Text)
                             If XX2 > CDec(txtSelad.Text) Then
-                                VSt2X2 = CDec(txtSelad.Text)
-                                tempdiff = CDec(C2) * (VSt2X2 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C2) * ((VSt2X2 - CDec(txtSelcd.Text)) ^ 3))
-                                dummy = CDec(txtHanswer1.Text) - VSt2X2
-                                xlapps.ActiveCell.Range("D3", "E3").Value = {VSt2X2, dummy.ToString("0.00")}
+                                tempdiff = CDec(C2) * (Verd ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C2) * ((Verd - CDec(txtSelcd.Text)) ^ 3))
+                                dummy = CDec(txtHanswer1.Text) - tempdiff
+                                xlapps.ActiveCell.Range("D3", "E3").Value = {Verd, dummy.ToString("0.00")}
                                 xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             End If
 
@@ -398,15 +395,15 @@ Partial Public Class NewRCurve3Pt
 
                             If XX2 > tran11 Then
                                 Pinc2 = tran11
-                                ' tempvsprre2 is still 0 on this single pass, so tempvsprre1
-                                ' reduces to C2·Selad²·Selcd. The next line takes curve 2's C22
-                                ' with the last written value cubed.
-                                tempvsprre1 = CDec(C2) * (CDec(txtSelad.Text) - tempvsprre2) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text)
-                                tempvsprre2 = CDec(C22) * (dummy) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelac.Text)
+                                ' tempvsprre2 is still 0 on this single pass, so tempvsprre1 is
+                                ' C2·(Selad²·Selcd − Selcd³), the falling offset at O; from it is
+                                ' taken curve 2's rising offset (C21) at X2, still 0 here.
+                                tempvsprre1 = CDec(C2) * (CDec(txtSelad.Text) - tempvsprre2) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text) - (CDec(C2) * ((CDec(txtSelcd.Text) - tempvsprre2) ^ 3))
+                                tempvsprre2 = CDec(C21) * (X2) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelac.Text)
                                 difference = tempvsprre1 - tempvsprre2
 
                                 xlapps.ActiveCell.Range("D3", "E3").Font.Color = RGB(255, 0, 0)
-                                xlapps.ActiveCell.Range("D3", "E3").Value = {XX2, difference.ToString("0.00")} 'red color parabola
+                                xlapps.ActiveCell.Range("D3", "E3").Value = {Pinc2, difference.ToString("0.00")} 'red color parabola
                                 xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
 
                             End If
@@ -452,8 +449,8 @@ Partial Public Class NewRCurve3Pt
                         Dim Verd As Decimal
                         Verd = CDec(txtSelad.Text)
                         Dim tran21 As Decimal
-                        ' This section handles curve 2 with L21 and C21, in columns J:K, which are
-                        ' headed from CT2.
+                        ' This section writes OO', P2 and Y2 in G:H, headed from O: curve 1's
+                        ' falling offset (C2) less curve 2's rising one (C21), then L21 and C21.
                         tran21 = CDec(txtTran21.Text)
                         Dim XX3 As Decimal
                         Dim VSt3X3 As Decimal = 0
@@ -515,31 +512,31 @@ Partial Public Class NewRCurve3Pt
 
                             VSt3X3 = CDec(C21) * (XX3 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text)
 
-                            dummy = CDec(txtHanswer2.Text) - VSt3X3
+                            dummy = VSt3X3 - (CDec(C2) * (CDec(txtSelad.Text) - XX3) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text) - (CDec(C2) * ((CDec(txtSelcd.Text) - XX3) ^ 3)))
                             ' Negating a string makes VB convert it back to a number, so curve 2
                             ' values appear with their sign flipped. For example, 12.345 is
                             ' formatted to "12.35" and written as "-12.35". Formatting and parsing
                             ' both use the current culture.
-                            xlapps.ActiveCell.Range("J3", "K3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}
+                            xlapps.ActiveCell.Range("G3", "H3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
 
                             XX3 += CDec(cbtxtVdist.Text)
                         End While
 
-                        While XX3 > CDec(txtSelcd.Text) And XX3 < CDec(txtSelad.Text)
+                        While XX3 > CDec(txtSelcd.Text) And XX3 <= CDec(txtSelad.Text)
                             VSt3X3 = CDec(C21) * (XX3 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C21) * ((XX3 - CDec(txtSelcd.Text)) ^ 3))
-                            dummy = CDec(txtHanswer2.Text) - VSt3X3
-                            xlapps.ActiveCell.Range("J3", "K3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}
+                            dummy = VSt3X3 - CDec(C2) * ((CDec(txtSelad.Text) - XX3) ^ 3) / CDec(txtSelad.Text) * CDec(txtSelcd.Text)
+                            xlapps.ActiveCell.Range("G3", "H3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             XX3 += CDec(cbtxtVdist.Text)
 
                             If XX3 > CDec(txtSelad.Text) Then
-                                VSt3X3 = CDec(txtSelad.Text)
-                                tempdiff = CDec(C21) * (VSt3X3 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C21) * ((VSt3X3 - CDec(txtSelcd.Text)) ^ 3))
-                                dummy = CDec(txtHanswer2.Text) - VSt3X3
-                                xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(255, 0, 0)
-                                xlapps.ActiveCell.Range("J3", "K3").Value = {VSt3X3, CStr(-(dummy.ToString("0.00")))}
-                                xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcel
+                                tempdiff = CDec(C21) * (Verd ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C21) * ((Verd - CDec(txtSelcd.Text)) ^ 3))
+                                If tempdiff <> dummy Then
+                                    xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(255, 0, 0)
+                                    xlapps.ActiveCell.Range("G3", "H3").Value = {Verd, CStr(-(tempdiff.ToString("0.00")))}
+                                    xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcel
+                                End If
                             End If
                         End While
 
@@ -548,9 +545,9 @@ Partial Public Class NewRCurve3Pt
 
                             noofvp += 1
                             dist3 = VSt3X3 + CDec(cbtxtVdist.Text) * CDec(noofvp) * CDec(txtHv21.Text)
-                            dummy = CDec(txtHanswer2.Text) - VSt3X3
-                            xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(255, 0, 0)
-                            xlapps.ActiveCell.Range("J3", "K3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}    ' red color parabola
+                            dummy = dist3
+                            xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(255, 0, 0)
+                            xlapps.ActiveCell.Range("G3", "H3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}    ' red color parabola
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             XX3 += CDec(cbtxtVdist.Text)
 
@@ -564,8 +561,8 @@ Partial Public Class NewRCurve3Pt
                                 ' less tempvsprg3, with the sign flipped like the rest of this
                                 ' table.
                                 Dim SUM As Decimal = (dummy + RYY1) / 2
-                                xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(255, 0, 0)
-                                xlapps.ActiveCell.Range("J3", "K3").Value = {Pinc3, CStr(-(SUM.ToString("0.00")))} 'red color parabola
+                                xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(255, 0, 0)
+                                xlapps.ActiveCell.Range("G3", "H3").Value = {Pinc3, CStr(-(SUM.ToString("0.00")))} 'red color parabola
                                 xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
 
                             End If
@@ -573,8 +570,8 @@ Partial Public Class NewRCurve3Pt
 
 
                         XX3 = XX3 - CDec(cbtxtVdist.Text)
-                        While XX3 < (VSt3X3 + tran21)
-                            If XX3 <= (VSt3X3 + tran21) Then
+                        While XX3 < (Verd + tran21)
+                            If XX3 <= (Verd + tran21) Then
                                 If (X3 <= CDec(txtSelcd.Text)) Then
 
                                     tempvsprre1 = CDec(C21) * (CDec(txtSelad.Text) - X3) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text) - (CDec(C21) * ((CDec(txtSelcd.Text) - X3) ^ 3))
@@ -582,17 +579,17 @@ Partial Public Class NewRCurve3Pt
                                 End If
                                 XX3 += CDec(cbtxtVdist.Text)
                                 X3 += CDec(cbtxtVdist.Text)
-                                If XX3 > (VSt3X3 + tran21) Then
-                                    XX3 = VSt3X3 + tran21
-                                    Pinc3 = dummy
+                                If XX3 > (Verd + tran21) Then
+                                    XX3 = Verd + tran21
+                                    Pinc3 = CDec(txtHanswer2.Text)
                                     tempvsprg3 = 0
-                                    xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(0, 0, 255)
-                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX3, CStr(-(Pinc3.ToString("0.00")))}
+                                    xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(0, 0, 255)
+                                    xlapps.ActiveCell.Range("G3", "H3").Value = {XX3, CStr(-(Pinc3.ToString("0.00")))}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                     Exit While
                                 Else
-                                    xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(0, 0, 255)
-                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX3, CStr(-(Pinc3.ToString("0.00")))}
+                                    xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(0, 0, 255)
+                                    xlapps.ActiveCell.Range("G3", "H3").Value = {XX3, CStr(-(dummy.ToString("0.00")))}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                 End If
 
@@ -619,8 +616,8 @@ Partial Public Class NewRCurve3Pt
                         Dim Verd As Decimal
                         Verd = CDec(txtSelad.Text)
                         Dim tran21 As Decimal
-                        ' Here tran21 holds L22, and the offsets use C22. The first two loops fill
-                        ' G:H, the columns headed from O.
+                        ' Here tran21 holds L22, and the offsets use C22. All rows go to J:K, the
+                        ' columns headed from CT2.
                         tran21 = CDec(txtTran22.Text)
                         Dim XX4 As Decimal
                         Dim VSt4X4 As Decimal = 0
@@ -684,7 +681,7 @@ Partial Public Class NewRCurve3Pt
                             VSt4X4 = CDec(C22) * (XX4 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text)
 
                             dummy = CDec(txtHanswer2.Text) - VSt4X4
-                            xlapps.ActiveCell.Range("G3", "H3").Value = {XX4, CStr(-(dummy.ToString("0.00")))}
+                            xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(dummy.ToString("0.00")))}
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             XX4 += CDec(cbtxtVdist.Text)
 
@@ -693,16 +690,15 @@ Partial Public Class NewRCurve3Pt
                         While XX4 > CDec(txtSelcd.Text) And XX4 < CDec(txtSelad.Text)
                             VSt4X4 = CDec(C22) * (XX4 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C22) * ((XX4 - CDec(txtSelcd.Text)) ^ 3))
                             dummy = CDec(txtHanswer2.Text) - VSt4X4
-                            xlapps.ActiveCell.Range("G3", "H3").Value = {XX4, CStr(-(dummy.ToString("0.00")))}
+                            xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(dummy.ToString("0.00")))}
                             xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                             XX4 += CDec(cbtxtVdist.Text)
                             If XX4 > CDec(txtSelad.Text) Then
-                                VSt4X4 = CDec(txtSelad.Text)
-                                tempdiff = CDec(C22) * (VSt4X4 ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C22) * ((VSt4X4 - CDec(txtSelcd.Text)) ^ 3))
-                                dummy = CDec(txtHanswer2.Text) - VSt4X4
+                                tempdiff = CDec(C22) * (Verd ^ 3) / CDec(txtSelad.Text) * CDec(txtSelac.Text) - (CDec(C22) * ((Verd - CDec(txtSelcd.Text)) ^ 3))
+                                dummy = CDec(txtHanswer2.Text) - tempdiff
                                 If tempdiff <> (dummy) Then
-                                    xlapps.ActiveCell.Range("G3", "H3").Font.Color = RGB(255, 0, 0)
-                                    xlapps.ActiveCell.Range("G3", "H3").Value = {VSt4X4, CStr(-(tempdiff.ToString("0.00")))}
+                                    xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(255, 0, 0)
+                                    xlapps.ActiveCell.Range("J3", "K3").Value = {Verd, CStr(-(dummy.ToString("0.00")))}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                 End If
                             End If
@@ -722,9 +718,8 @@ Partial Public Class NewRCurve3Pt
                             If XX4 > tran21 Then
 
                                 Pinc4 = tran21
-                                tempvsprre1 = CDec(C22) * (CDec(txtSelad.Text) - tempvsprre2) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text)
-                                tempvsprre2 = CDec(C22) * (dummy) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelac.Text)
-                                difference = tempvsprre1 - tempvsprre2
+                                tempvsprre1 = CDec(C22) * (CDec(txtSelad.Text) - tempvsprre2) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text) - (CDec(C22) * ((CDec(txtSelcd.Text) - tempvsprre2) ^ 3))
+                                difference = (dummy + tempvsprre1) / 2
 
                                 xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(255, 0, 0)
                                 xlapps.ActiveCell.Range("J3", "K3").Value = {Pinc4, CStr(-(difference.ToString("0.00")))} 'red color parabola
@@ -735,8 +730,8 @@ Partial Public Class NewRCurve3Pt
 
 
                         XX4 = XX4 - CDec(cbtxtVdist.Text)
-                        While XX4 < (VSt4X4 + tran21)
-                            If XX4 <= (VSt4X4 + tran21) Then
+                        While XX4 < (Verd + tran21)
+                            If XX4 <= (Verd + tran21) Then
                                 If (X4 <= CDec(txtSelcd.Text)) Then
 
                                     tempvsprre1 = CDec(C22) * (CDec(txtSelad.Text) - X4) ^ 3 / CDec(txtSelad.Text) * CDec(txtSelcd.Text) - (CDec(C22) * ((CDec(txtSelcd.Text) - X4) ^ 3))
@@ -744,17 +739,17 @@ Partial Public Class NewRCurve3Pt
                                 End If
                                 XX4 += CDec(cbtxtVdist.Text)
                                 X4 += CDec(cbtxtVdist.Text)
-                                If XX4 > (VSt4X4 + tran21) Then
-                                    XX4 = VSt4X4 + tran21
+                                If XX4 > (Verd + tran21) Then
+                                    XX4 = Verd + tran21
                                     Pinc4 = CDec(txtHanswer2.Text)
                                     tempvsprg4 = 0
                                     xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(0, 0, 255)
-                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(Pinc4.ToString("0.00")))}
+                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(tempvsprg4.ToString("0.00")))}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                     Exit While
                                 Else
                                     xlapps.ActiveCell.Range("J3", "K3").Font.Color = RGB(0, 0, 255)
-                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(Pinc4.ToString("0.00")))}
+                                    xlapps.ActiveCell.Range("J3", "K3").Value = {XX4, CStr(-(tempvsprre1.ToString("0.00")))}
                                     xlapps.ActiveCell.Offset(1, 0).Activate() ' change the select dcell
                                 End If
 

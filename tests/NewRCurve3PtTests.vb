@@ -61,10 +61,17 @@ Public Class NewRCurve3PtTests
         End Using
     End Sub
 
-    ''' <summary>B,C,D exports through Timer1: the four tables side by side in A:B, D:E, G:H and J:K.</summary>
-    <Fact>
-    Public Sub ExportWritesTheReportRows()
-        Using form = Calculated(0, 0, "500 30 40 400 30 40")
+    ''' <summary>
+    ''' B,C,D exports through Timer1, A,C,D through Timer2: the four tables side by side in A:B,
+    ''' D:E, G:H and J:K, compared as numbers (a sheet distance 5.00 is the report's 5). DUOMATIC
+    ''' reaches the rows at L11, L12, L21 and L22 too. A,C,D: P1(20) = X1(15) + 5·H1/L11 = 10.53 +
+    ''' 5·80.254/42 = 20.09; Z1(AD) = H1 − C2·(AD²·AC − (AD − CD)³) = 80.25 − 24.32 = 55.94.
+    ''' </summary>
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub ExportWritesTheReportRows(chord As Integer)
+        Using form = Calculated(1, chord, "600 42 33 800 37 46")
             Dim path = FreshFile("export.xlsx")
             form.SaveFileDialog2.FileName = path
             Answering(Sub()
@@ -73,7 +80,7 @@ Public Class NewRCurve3PtTests
                       End Sub)
             Dim sheet = File.ReadAllText(path)
             For i = 0 To 3
-                Assert.Equal(Table(form.TextBox1.Text, i + 1), Pairs(sheet, 3 * i))
+                Assert.Equal(Numbers(Table(form.TextBox1.Text, i + 1)), Numbers(Pairs(sheet, 3 * i)))
             Next
         End Using
     End Sub
