@@ -112,6 +112,17 @@ Partial Public Class NewCwTr3Pt
                             xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {x, y.ToString("0.00")}
                             xlApp.ActiveCell.Offset(1, 0).Activate()
                             x = x + cbtxtVdist.Text
+                            ' As in the report, a step past bd adds a row at exactly bd, unless the
+                            ' last row already fell on bd. y keeps the last stepped value.
+                            If x > txtSelbd.Text Then
+                                Dim q As Decimal = (txtKval1.Text * bd ^ 3) / txtSelbd.Text * txtSelbc.Text - txtKval1.Text * (bd - txtSelcd.Text) ^ 3
+                                If q = y Then
+                                    Exit While
+                                End If
+                                xlApp.ActiveCell.Range("A2", "B2").Font.Color = RGB(250, 190, 0)
+                                xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {bd, q.ToString("0.00")}
+                                xlApp.ActiveCell.Offset(1, 0).Activate()
+                            End If
                         End While
 
                         While x > txtSelbd.Text And x < T1
@@ -226,6 +237,15 @@ Partial Public Class NewCwTr3Pt
                             xlApp.ActiveCell.Range("D2").Value = x
                             xlApp.ActiveCell.Offset(1, 0).Activate()
                             x = x + cbtxtVdist.Text
+                            ' A step past bd adds a row at exactly bd, as in the report.
+                            If x > txtSelbd.Text Then
+                                Hans1 = txtHanswer.Text - CDec((txtKval2.Text * bd ^ 3) / txtSelbd.Text * txtSelbc.Text - txtKval2.Text * (bd - txtSelcd.Text) ^ 3)
+                                xlApp.ActiveCell.Range("E2").Font.Color = RGB(0, 176, 240)
+                                xlApp.ActiveCell.Range("E2").Value = Hans1.ToString("0.00")
+                                xlApp.ActiveCell.Range("D2").Font.Color = RGB(0, 176, 240)
+                                xlApp.ActiveCell.Range("D2").Value = bd
+                                xlApp.ActiveCell.Offset(1, 0).Activate()
+                            End If
                         End While
 
                         While x >= txtSelbd.Text And x < T2
@@ -262,9 +282,9 @@ Partial Public Class NewCwTr3Pt
                                 End If
                                 x = x + cbtxtVdist.Text
                                 w = w + cbtxtVdist.Text
-                                ' With >=, a station landing exactly on Tsum2 is written once, as
-                                ' the closing row with offset 0.
-                                If x >= Tsum2 Then
+                                ' As in the report, only a step past Tsum2 is clamped to it with
+                                ' offset 0; a station exactly on Tsum2 keeps the carried offset.
+                                If x > Tsum2 Then
                                     x = Tsum2
                                     w2 = 0
 

@@ -119,6 +119,17 @@ Partial Public Class NewCwTr3Pt
                             xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {x, y.ToString("0.00")}
                             xlApp.ActiveCell.Offset(1, 0).Activate()
                             x = CDec(CDbl(x) + CDbl(cbtxtVdist.Text))
+                            ' As in the report, a step past Selad adds a row at exactly Selad, unless
+                            ' the last row already fell on it. y keeps the last stepped value.
+                            If CDbl(x) > CDbl(txtSelad.Text) Then
+                                Dim yad As Decimal = CDec(txtKval1.Text * (selad ^ 3) / txtSelad.Text * txtSelac.Text - (txtKval1.Text * ((CDbl(selad) - CDbl(txtSelcd.Text)) ^ 3)))
+                                If yad = y Then
+                                    Exit While
+                                End If
+                                xlApp.ActiveCell.Range("A2", "B2").Font.Color = RGB(250, 190, 0)
+                                xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {selad, yad.ToString("0.00")}
+                                xlApp.ActiveCell.Offset(1, 0).Activate()
+                            End If
 
                         End While
 
@@ -268,6 +279,15 @@ Partial Public Class NewCwTr3Pt
 
                             xlApp.ActiveCell.Offset(1, 0).Activate()
                             x = CDec(CDbl(x) + CDbl(cbtxtVdist.Text))
+                            ' A step past Selad adds a row at exactly Selad, as in the report.
+                            If CDbl(x) > CDbl(txtSelad.Text) Then
+                                ytmper = CDec(txtHanswer.Text - CDec(txtKval2.Text * (selad ^ 3) / txtSelad.Text * txtSelac.Text - (txtKval2.Text * ((CDbl(selad) - CDbl(txtSelcd.Text)) ^ 3))))
+                                xlApp.ActiveCell.Range("E2").Font.Color = RGB(0, 176, 240)
+                                xlApp.ActiveCell.Range("E2").Value = ytmper.ToString("0.00")
+                                xlApp.ActiveCell.Range("D2").Font.Color = RGB(0, 176, 240)
+                                xlApp.ActiveCell.Range("D2").Value = selad
+                                xlApp.ActiveCell.Offset(1, 0).Activate()
+                            End If
 
                         End While
 
@@ -311,7 +331,7 @@ Partial Public Class NewCwTr3Pt
                                 x = CDec(CDbl(x) + CDbl(cbtxtVdist.Text))
                                 ycont = CDec(CDbl(ycont) + CDbl(cbtxtVdist.Text))
 
-                                If x >= ans Then
+                                If x > ans Then
                                     x = ans
                                     radius2 = 0
                                     xlApp.ActiveCell.Range("E2").Font.Color = RGB(112, 48, 160)
