@@ -53,10 +53,11 @@ Friend Module Ui
         Assert.True(condition(), "timed out")
     End Sub
 
-    ''' <summary>A fresh absolute path in the temp folder for a file that a dialog saves.</summary>
+    ''' <summary>An absolute path in a new empty folder, so the file dialog lists nothing.</summary>
     Friend Function FreshFile(name As String) As String
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "tpl-" & Guid.NewGuid().ToString("N") & "-" & name)
-        Return path
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "tpl-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return IO.Path.Combine(folder, name)
     End Function
 
     ''' <summary>The report's rows whose area starts with the label (" X1 ..."), as "distance value".</summary>
