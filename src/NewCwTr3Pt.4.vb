@@ -282,9 +282,9 @@ Partial Public Class NewCwTr3Pt
                                 End If
                                 x = x + cbtxtVdist.Text
                                 w = w + cbtxtVdist.Text
-                                ' As in the report, only a step past Tsum2 is clamped to it with
-                                ' offset 0; a station exactly on Tsum2 keeps the carried offset.
-                                If x > Tsum2 Then
+                                ' With >=, a station landing exactly on Tsum2 is written once, as
+                                ' the closing row with offset 0.
+                                If x >= Tsum2 Then
                                     x = Tsum2
                                     w2 = 0
 

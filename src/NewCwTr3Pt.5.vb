@@ -331,7 +331,7 @@ Partial Public Class NewCwTr3Pt
                                 x = CDec(CDbl(x) + CDbl(cbtxtVdist.Text))
                                 ycont = CDec(CDbl(ycont) + CDbl(cbtxtVdist.Text))
 
-                                If x > ans Then
+                                If x >= ans Then
                                     x = ans
                                     radius2 = 0
                                     xlApp.ActiveCell.Range("E2").Font.Color = RGB(112, 48, 160)
