@@ -4,6 +4,230 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class NewCCurve3Pt
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Exports the "B,C,D" tables: the same workbook as Timer2_Tick, with BC and BD in place of AC
+    ''' and AD, so the rows are those that btnAddVal_Click writes to the report for "B,C,D".
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        LoadingFormm.Show()
+        LoadingFormm.ProgressBar1.Increment(10)
+        ' The timer is stopped before the modal save dialog, which still lets timer ticks run, so
+        ' the export cannot start a second time.
+        If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
+            Timer1.Stop()
+            LoadingFormm.Hide()
+            Try
+                btnExlFile.Text = "Please Wait......"
+                SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
+                ' On Cancel no Excel instance is started and nothing is written.
+                If SaveFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Dim oMissing As Object = System.Reflection.Missing.Value
+                    Dim oExcel As New Excel.Application
+                    Dim oBooks As Excel.Workbook
+                    Dim oSheet As Excel.Worksheet
+                    oBooks = oExcel.Workbooks.Add(oMissing)
+                    oSheet = oBooks.Sheets("sheet1")
+                    '--------------------distance vs value in SC1 to SC2 Calculation--------------------------
+                    Try
+                        Dim vd As Decimal = cbtxtVdist.Text
+                        Dim selbc As Decimal = txtSelbc.Text
+                        Dim selbd As Decimal = txtSelbd.Text
+                        Dim mcname As String = txtSelmc.Text
+                        Dim dv As Decimal
+                        Dim selv As Decimal
+                        Dim radias1 As Decimal = txtRadias1.Text
+                        Dim radias2 As Decimal = txtRadias2.Text
+                        Dim selchodPt As String
+                        selchodPt = cbChodSel.Text
+                        Dim H1 As Decimal = txtHanswer1.Text
+                        Dim H2 As Decimal = txtHanswer2.Text
+                        'Write Headers in first row.
+                        oExcel.Range("A1").Activate()
+                        oExcel.Range("A1:H1").Merge()
+                        oExcel.ActiveCell.FormulaR1C1 = "COMPOUND CURVE    " + vbTab + "   SELECTED MACHINE = " + vbTab + "" + mcname + "" + vbTab + "   SELECTED CHORD POINTS= " + vbTab + "" + selchodPt + "" 'set title in the cell
+                        oExcel.Range("A2").Activate()
+                        oExcel.Range("A2:H2").Merge()
+                        oExcel.ActiveCell.FormulaR1C1 = " RADIAS1(m) =  " & vbTab & "" & radias1 & "" & vbTab & "   RADIAS2(m)=  " & vbTab & "" & radias2 & "" & vbTab & "   H1 =  " & vbTab & "" & H1.ToString("0.00") & "" & vbTab & "   H2 =  " & vbTab & "" & H2.ToString("0.00") & ""
+                        oExcel.Range("A3").Activate()
+                        oExcel.Range("A3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Dist.from SC1"
+                        oExcel.Range("B3").Activate()
+                        oExcel.Range("B3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Value(mm)In X1"
+                        oExcel.Range("C3").ColumnWidth = 5
+                        oExcel.Range("D3").Activate()
+                        oExcel.Range("D3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Dist.from O"
+                        oExcel.Range("E3").Activate()
+                        oExcel.Range("E3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Value(mm)In OO'"
+                        oExcel.Range("F3").ColumnWidth = 5
+                        oExcel.Range("G3").Activate()
+                        oExcel.Range("G3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Dist.from CS2"
+                        oExcel.Range("H3").Activate()
+                        oExcel.Range("H3").ColumnWidth = 15
+                        oExcel.ActiveCell.FormulaR1C1 = "Value(mm)in W2"
+
+                        'fix COMPOUND Curve by co ordinates ..................
+                        oExcel.Range("B3").Activate()
+                        ' With A3 active, ActiveCell.Range("A2", "B2") is the row below it, so
+                        ' each table starts on row 4.
+                        oExcel.Range("A3").Activate()
+                        While (dv <= txtSelcd.Text)
+                            ' (500/R1)*(BC/BD)*x^2: with CSM (BC = 6.05, CD = 11.20, BD = 17.25)
+                            ' and R1 = 500, x = 5 gives 6.05/17.25*25 = 8.77.
+                            selv = ((500 / radias1) * txtSelbc.Text / txtSelbd.Text) * dv ^ 2
+                            oExcel.ActiveCell.Range("A2", "B2").Value = {dv, selv.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+                            dv = dv + cbtxtVdist.Text
+                        End While
+                        While (dv > txtSelcd.Text And dv <= txtSelbd.Text)
+                            Dim order1 As Decimal
+                            Dim order2 As Decimal
+                            ' Past CD the R1 parabola measured from CD is subtracted; at x = BD the
+                            ' value is (500/R1)*BC*CD, which is H1.
+                            selv = (((500 / radias1) * txtSelbc.Text / txtSelbd.Text) * dv ^ 2) - ((500 / radias1) * (dv - txtSelcd.Text) ^ 2)
+                            oExcel.ActiveCell.Range("A2", "B2").Value = {dv, selv.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+                            dv = dv + cbtxtVdist.Text
+                            ' A closing row at exactly BD, unless the last row was already there
+                            ' (the same value), as in the report.
+                            If (dv > txtSelbd.Text) Then
+                                order1 = txtSelbd.Text
+                                order2 = ((500 / radias1) * txtSelbc.Text / txtSelbd.Text) * order1 ^ 2 - ((500 / radias1) * (order1 - txtSelcd.Text) ^ 2)
+                                If (order2 = selv) Then
+                                    Exit While
+                                Else
+                                    oExcel.ActiveCell.Range("A2", "B2").Value = {order1, order2.ToString("0.00")}
+                                    oExcel.ActiveCell.Offset(1, 0).Activate()
+                                End If
+                            End If
+                        End While
+                    Catch ex As Exception
+                        MessageBox.Show("An unknown errorr occured", "Error")
+                    End Try
+
+                    'CS1 to PC1 and CS2 to PC2 Coordinate
+                    Try
+                        Dim vd1 As Decimal = cbtxtVdist.Text
+                        Dim selbc1 As Decimal = txtSelbc.Text
+                        Dim selbd1 As Decimal = txtSelbd.Text
+                        Dim dv1 As Decimal
+                        Dim selv1 As Decimal
+                        Dim order11 As Decimal
+                        Dim order12 As Decimal
+                        Dim result As Decimal
+                        Dim radias1 As Decimal = txtRadias1.Text
+                        Dim radias2 As Decimal = txtRadias2.Text
+                        oExcel.Range("B3").Activate()
+                        oExcel.Range("A3").Activate()
+                        While (dv1 <= txtSelcd.Text)
+                            Dim order1 As Decimal
+                            Dim order2 As Decimal
+                            ' OO' is an X1 term on R2 plus a W2 term on R1: H1 at x = 0, H2 at
+                            ' x = BD.
+                            order1 = (((500 / radias2) * txtSelbc.Text / txtSelbd.Text) * dv1 ^ 2)
+                            order2 = (((500 / radias1) * (txtSelbd.Text - dv1) ^ 2) * (txtSelcd.Text / txtSelbd.Text)) - ((500 * (txtSelcd.Text - dv1) ^ 2) / radias1)
+                            selv1 = order1 + order2
+                            oExcel.ActiveCell.Range("D2", "E2").Value = {dv1, selv1.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+                            dv1 = dv1 + cbtxtVdist.Text
+                        End While
+                        While (dv1 > txtSelcd.Text And dv1 <= txtSelbd.Text)
+                            Dim order2 As Decimal
+                            Dim order1rad2 As Decimal
+                            order1rad2 = (((500 / radias2) * txtSelbc.Text / txtSelbd.Text) * dv1 ^ 2) - ((500 / radias2) * (dv1 - txtSelcd.Text) ^ 2)
+                            order2 = ((500 / radias1) * ((txtSelbd.Text - dv1) ^ 2)) * (txtSelcd.Text / txtSelbd.Text)
+                            selv1 = order1rad2 + order2
+                            oExcel.ActiveCell.Range("D2", "E2").Value = {dv1, selv1.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+                            dv1 = dv1 + cbtxtVdist.Text
+
+                            If (dv1 > txtSelbd.Text) Then
+                                order11 = txtSelbd.Text
+                                Dim rad2 As Decimal = ((((500 / radias2) * txtSelbc.Text / txtSelbd.Text) * order11 ^ 2) - ((500 / radias2) * (order11 - txtSelcd.Text) ^ 2))
+                                order12 = ((((500 / radias1) * (txtSelbd.Text - order11) ^ 2)) * (txtSelcd.Text / txtSelbd.Text))
+                                result = rad2 + order12
+                                ' The report's OO' table compares positions, not values: the
+                                ' closing row is left out only when the last row stood at BD.
+                                ' With R1 = R2 every OO' value is H, so a value test would drop it.
+                                If (order11 = dv1 - cbtxtVdist.Text) Then
+                                    Exit While
+                                Else
+                                    oExcel.ActiveCell.Range("D2", "E2").Value = {order11, result.ToString("0.00")}
+                                    oExcel.ActiveCell.Offset(1, 0).Activate()
+                                End If
+                            End If
+                        End While
+                    Catch ex As Exception
+                        MessageBox.Show("An unknown errorr occured", "Error")
+                    End Try
+
+                    'SCPC2 to SC2 Coordinates
+                    Try
+                        Dim vd2 As Decimal = cbtxtVdist.Text
+                        Dim selbc1 As Decimal = txtSelbc.Text
+                        Dim selbd1 As Decimal = txtSelbd.Text
+                        Dim dv2 As Decimal = 0
+                        Dim selv2 As Decimal = 0
+                        Dim order11 As Decimal
+                        Dim order12 As Decimal
+                        Dim radias2 As Decimal = txtRadias2.Text
+                        oExcel.Range("B3").Activate()
+                        oExcel.Range("A3").Activate()
+                        While (dv2 <= txtSelcd.Text)
+                            ' W2 mirrors X1 on R2: H2 at x = 0, 0 at x = BD.
+                            selv2 = ((500 / radias2) * (txtSelbd.Text - dv2) ^ 2) * (txtSelcd.Text / txtSelbd.Text) - (500 * (txtSelcd.Text - dv2) ^ 2 / radias2)
+
+                            oExcel.ActiveCell.Range("G2", "H2").Value = {dv2, selv2.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+                            dv2 = dv2 + cbtxtVdist.Text
+                        End While
+                        While (dv2 > txtSelcd.Text And dv2 <= txtSelbd.Text)
+                            selv2 = ((500 / radias2) * (txtSelbd.Text - dv2) ^ 2) * (txtSelcd.Text / txtSelbd.Text)
+                            oExcel.ActiveCell.Range("G2", "H2").Value = {dv2, selv2.ToString("0.00")}
+                            oExcel.ActiveCell.Offset(1, 0).Activate()
+
+                            dv2 = dv2 + cbtxtVdist.Text
+
+                            If (dv2 > txtSelbd.Text) Then
+
+                                order11 = txtSelbd.Text
+                                order12 = ((500 / radias2) * (txtSelbd.Text - order11) ^ 2) * (txtSelcd.Text / txtSelbd.Text)
+
+                                If (order12 = selv2) Then
+                                    Exit While
+                                Else
+                                    oExcel.ActiveCell.Range("G2", "H2").Value = {order11, order12.ToString("0.00")}
+                                    oExcel.ActiveCell.Offset(1, 0).Activate()
+                                End If
+                            End If
+                        End While
+                        Console.ReadLine()
+                    Catch ex As Exception
+                        MessageBox.Show("An unknown errorr occured", "Error")
+                    End Try
+                    oSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
+                    oSheet.SaveAs(SaveFileDialog2.FileName)
+                    oBooks.Close()
+                    oExcel.Quit()
+                    releaseObject(oExcel)
+                    releaseObject(oBooks)
+                    releaseObject(oSheet)
+                    MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
+                    btnExlFile.Text = "Exported to Excel"
+                    btnExlFile.Enabled = False
+
+
+                End If
+
+            Catch ex As Exception
+                MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+    End Sub
+
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         LoadingFormm.Show()
         LoadingFormm.ProgressBar1.Increment(10)

@@ -1,6 +1,17 @@
 Partial Public Class NewCCurve3Pt
     Inherits Form
 
+    Private Sub NewCCurve3Pt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
+        ' My.Forms.MainForm reuses the default MainForm instance, creating one if none exists.
+        My.Forms.MainForm.Show()
+        ' Close comes after Show so the main window is up before this form goes.
+        Me.Close()
+    End Sub
+
     ''' <summary>
     ''' Fills the selected chord spans, computes H1 and H2 for both radii, and writes the X1, OO'
     ''' and W2 versine tables to the report file. It then shows that file and plots the same tables
@@ -693,5 +704,54 @@ Partial Public Class NewCCurve3Pt
 
         End If
 
+    End Sub
+
+    'Change Layout of Form
+    Private Sub btnColChng_Click(sender As Object, e As EventArgs) Handles btnColChng.Click
+        Dim c = New ColorDialog()
+        ' Cancel leaves the current colour unchanged.
+        If c.ShowDialog() = DialogResult.OK Then
+            Me.BackColor = c.Color
+        End If
+    End Sub
+    Private Sub btnColChng2_Click(sender As Object, e As EventArgs) Handles btnColChng2.Click
+        Dim c = New ColorDialog()
+        If c.ShowDialog() = DialogResult.OK Then
+            Me.ForeColor = c.Color
+        End If
+    End Sub
+
+    'Saving to Text File
+    Private Sub btnTxt1_Click(sender As Object, e As EventArgs) Handles btnTxt1.Click
+        ' txtHanswer2 is the last box btnAddVal_Click fills, after all of its checks, so an empty
+        ' box means no calculation has been made.
+        If txtHanswer2.Text = "" Then
+            MessageBox.Show(" Please Enter complete data and Click Calculate ", "Error")
+        Else
+            MessageBox.Show("While Saving File, Please put File Extension as .txt", "Wait!")
+            SaveFileDialog1.ShowDialog()
+        End If
+    End Sub
+    Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
+        ' FileOk fires only after the user confirms a name; the file gets the report in TextBox1,
+        ' and an existing file is overwritten.
+        Dim file As New IO.StreamWriter(SaveFileDialog1.FileName)
+        file.Write(TextBox1.Text)
+        file.Close()
+    End Sub
+
+    'Generate Excel File
+    Private Sub btnExlFile_Click(sender As Object, e As EventArgs) Handles btnExlFile.Click
+        If txtHanswer2.Text = "" Then
+            MessageBox.Show(" Please Enter complete data and Click Calculate ", "Error")
+        ElseIf cbChodSel.SelectedIndex = -1 Then
+            MessageBox.Show("Please Select Chord Points", "Error")
+        ElseIf cbChodSel.SelectedIndex = 0 Then
+            ' "B,C,D" is exported by Timer1_Tick and "A,C,D" by Timer2_Tick. The click returns at
+            ' once and the export runs on the timer's Tick.
+            Timer1.Start()
+        Else
+            Timer2.Start()
+        End If
     End Sub
 End Class

@@ -1,0 +1,94 @@
+Public Class NewCCurve3PtTests
+
+    ''' <summary>CSM (AB 5.00, BC 6.05, CD 11.20) calculated for the chord points, radii and interval.</summary>
+    Private Shared Function Calculated(form As NewCCurve3Pt, chord As String, radias1 As String, radias2 As String, interval As String) As NewCCurve3Pt
+        form.Show()
+        form.cbTes1.SelectedIndex = 0
+        form.cbtxtVdist.SelectedItem = interval
+        form.cbChodSel.SelectedItem = chord
+        form.txtRadias1.Text = radias1
+        form.txtRadias2.Text = radias2
+        form.btnAddVal.PerformClick()
+        Return form
+    End Function
+
+    Private Shared Function Exported(form As NewCCurve3Pt) As String
+        Dim path = FreshFile("export.xlsx")
+        form.SaveFileDialog2.FileName = path
+        Answering(Sub()
+                      form.btnExlFile.PerformClick()
+                      PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
+                  End Sub)
+        Return File.ReadAllText(path)
+    End Function
+
+    ''' <summary>
+    ''' B,C,D with R1 = R2 = 437.5 (500/R = 8/7) and a 1.75 m interval: BD = 17.25 and H1 =
+    ''' 8/7*6.05*11.20 = 77.44. X1 ends on H1 at BD, and OO' is H at every point, with the end row
+    ''' at BD (off the steps) included. Both the report and the export keep that row because they
+    ''' test its position. A test of the value would drop it here.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportBcdWritesTheReportRows()
+        Using form = Calculated(New NewCCurve3Pt(), "B,C,D", "437.5", "437.5", "1.75")
+            Dim report = form.TextBox1.Text
+            Dim x1 = Rows(report, "X1")
+            Assert.Equal({"7 19.64", "14 69.60", "17.25 77.44"}, {x1(4), x1(8), x1.Last()})
+            Assert.Equal(Enumerable.Repeat("77.44", 11), Rows(report, "OO'").Select(Function(r) r.Split(" "c)(1)))
+            Assert.Equal("17.25 77.44", Rows(report, "OO'").Last())
+            Dim sheet = Exported(form)
+            Assert.Equal(x1, Pairs(sheet, 0))
+            Assert.Equal(Rows(report, "OO'"), Pairs(sheet, 3))
+            Assert.Equal(Rows(report, "W2"), Pairs(sheet, 6))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A,C,D (AC 11.05, AD 22.25) with R1 = 500 and R2 = 1000 goes to Timer2. X1 ends on H1 =
+    ''' 11.05*11.20 = 123.76, and W2 starts on H2 = 61.88.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportAcdRunsTimer2()
+        Using form = Calculated(New NewCCurve3Pt(), "A,C,D", "500", "1000", "5.00")
+            Dim report = form.TextBox1.Text
+            Assert.Equal("22.25 123.76", Rows(report, "X1").Last())
+            Assert.Equal("0 61.88", Rows(report, "W2").First())
+            Dim sheet = Exported(form)
+            Assert.Equal(Rows(report, "X1"), Pairs(sheet, 0))
+            Assert.Equal(Rows(report, "OO'"), Pairs(sheet, 3))
+            Assert.Equal(Rows(report, "W2"), Pairs(sheet, 6))
+        End Using
+    End Sub
+
+    ''' <summary>From MainForm, Three Point Lining, Compound Curve: saves the report, then goes back.</summary>
+    <Fact>
+    Public Sub SaveTextWritesTheReportAndBackReturns()
+        App.MainForm.Show()
+        App.MainForm.btn3Pt.PerformClick()
+        Assert.False(App.MainForm.Visible)
+        App.MainForm3Pt.Button3.PerformClick()
+        Dim form = App.NewCCurve3Pt
+        Assert.True(form.Visible)
+        Assert.False(App.MainForm3Pt.Visible)
+        Calculated(form, "B,C,D", "500", "500", "5.00")
+        Dim path = FreshFile("report.txt")
+        form.SaveFileDialog1.FileName = path
+        Dim shown = Answering(Sub() form.btnTxt1.PerformClick())
+        Assert.Equal({"Wait!: While Saving File, Please put File Extension as .txt"}, shown)
+        Assert.Equal(form.TextBox1.Text, File.ReadAllText(path))
+        form.btnBack.PerformClick()
+        Assert.True(App.MainForm.Visible)
+        Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ExportNeedsACalculationAndChordPoints()
+        Using form As New NewCCurve3Pt()
+            form.Show()
+            Assert.Equal({"Error:  Please Enter complete data and Click Calculate "}, Answering(Sub() form.btnExlFile.PerformClick()))
+            Calculated(form, "B,C,D", "500", "500", "5.00")
+            form.cbChodSel.SelectedIndex = -1
+            Assert.Equal({"Error: Please Select Chord Points"}, Answering(Sub() form.btnExlFile.PerformClick()))
+        End Using
+    End Sub
+End Class
