@@ -388,7 +388,7 @@ Partial Public Class NewCCurve3Pt
                                 ' holds only the R2 part.
                                 order12 = ((((500 / radias1) * (txtSelad.Text - order11) ^ 2)) * (txtSelcd.Text / txtSelad.Text))
                                 result = rad2 + order12
-                                If (result = selv1) Then
+                                If (order11 = dv1 - cbtxtVdist.Text) Then
                                     Exit While
                                 Else
                                     oExcel.ActiveCell.Range("D2", "E2").Value = {order11, result.ToString("0.00")}

@@ -44,15 +44,17 @@ Public Class NewCCurve3PtTests
     End Sub
 
     ''' <summary>
-    ''' A,C,D (AC 11.05, AD 22.25) with R1 = 500 and R2 = 1000 goes to Timer2. X1 ends on H1 =
-    ''' 11.05*11.20 = 123.76, and W2 starts on H2 = 61.88.
+    ''' A,C,D (AC 11.05, AD 22.25) with R1 = R2 = 875 goes to Timer2. X1 ends on H1 = 500/875 *
+    ''' 11.05*11.20 = 70.72, W2 starts on H2 = 70.72, and OO' is H everywhere, its end row at AD
+    ''' (off the steps) included as the report keeps it.
     ''' </summary>
     <Fact>
     Public Sub ExportAcdRunsTimer2()
-        Using form = Calculated(New NewCCurve3Pt(), "A,C,D", "500", "1000", "5.00")
+        Using form = Calculated(New NewCCurve3Pt(), "A,C,D", "875", "875", "5.00")
             Dim report = form.TextBox1.Text
-            Assert.Equal("22.25 123.76", Rows(report, "X1").Last())
-            Assert.Equal("0 61.88", Rows(report, "W2").First())
+            Assert.Equal("22.25 70.72", Rows(report, "X1").Last())
+            Assert.Equal("22.25 70.72", Rows(report, "OO'").Last())
+            Assert.Equal("0 70.72", Rows(report, "W2").First())
             Dim sheet = Exported(form)
             Assert.Equal(Rows(report, "X1"), Pairs(sheet, 0))
             Assert.Equal(Rows(report, "OO'"), Pairs(sheet, 3))
