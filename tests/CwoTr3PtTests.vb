@@ -51,13 +51,7 @@ Public Class CwoTr3PtTests
     <InlineData(1)>
     Public Sub ExportWritesTheReportRows(chord As Integer)
         Using form = Calculated(0, "500", chord)
-            Dim path = FreshFile("export.xlsx")
-            form.SaveFileDialog2.FileName = path
-            Answering(Sub()
-                          form.btnExlFile.PerformClick()
-                          PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
-                      End Sub)
-            Dim sheet = File.ReadAllText(path)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             Assert.Equal(Rows(form.TextBox1.Text, "X"), Pairs(sheet, 0))
             Assert.Equal(Rows(form.TextBox1.Text, "W"), Pairs(sheet, 3))
         End Using

@@ -32,13 +32,7 @@ Public Class CwoTr4ptTests
     <Fact>
     Public Sub ExportWritesTheReportRows()
         Using form = Calculated()
-            Dim path = FreshFile("export.xlsx")
-            form.SaveFileDialog2.FileName = path
-            Answering(Sub()
-                          form.btnExlFile.PerformClick()
-                          PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
-                      End Sub)
-            Dim sheet = File.ReadAllText(path)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             Assert.Equal(Rows(form.TextBox1.Text, "X"), Pairs(sheet, 0))
             Assert.Equal(Rows(form.TextBox1.Text, "W"), Pairs(sheet, 3))
         End Using

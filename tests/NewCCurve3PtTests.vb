@@ -12,16 +12,6 @@ Public Class NewCCurve3PtTests
         Return form
     End Function
 
-    Private Shared Function Exported(form As NewCCurve3Pt) As String
-        Dim path = FreshFile("export.xlsx")
-        form.SaveFileDialog2.FileName = path
-        Answering(Sub()
-                      form.btnExlFile.PerformClick()
-                      PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
-                  End Sub)
-        Return File.ReadAllText(path)
-    End Function
-
     ''' <summary>
     ''' B,C,D with R1 = R2 = 437.5 (500/R = 8/7) and a 1.75 m interval: BD = 17.25 and H1 =
     ''' 8/7*6.05*11.20 = 77.44. X1 ends on H1 at BD, and OO' is H at every point, with the end row
@@ -36,7 +26,7 @@ Public Class NewCCurve3PtTests
             Assert.Equal({"7 19.64", "14 69.60", "17.25 77.44"}, {x1(4), x1(8), x1.Last()})
             Assert.Equal(Enumerable.Repeat("77.44", 11), Rows(report, "OO'").Select(Function(r) r.Split(" "c)(1)))
             Assert.Equal("17.25 77.44", Rows(report, "OO'").Last())
-            Dim sheet = Exported(form)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             Assert.Equal(x1, Pairs(sheet, 0))
             Assert.Equal(Rows(report, "OO'"), Pairs(sheet, 3))
             Assert.Equal(Rows(report, "W2"), Pairs(sheet, 6))
@@ -55,7 +45,7 @@ Public Class NewCCurve3PtTests
             Assert.Equal("22.25 70.72", Rows(report, "X1").Last())
             Assert.Equal("22.25 70.72", Rows(report, "OO'").Last())
             Assert.Equal("0 70.72", Rows(report, "W2").First())
-            Dim sheet = Exported(form)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             Assert.Equal(Rows(report, "X1"), Pairs(sheet, 0))
             Assert.Equal(Rows(report, "OO'"), Pairs(sheet, 3))
             Assert.Equal(Rows(report, "W2"), Pairs(sheet, 6))

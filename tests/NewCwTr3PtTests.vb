@@ -61,13 +61,7 @@ Public Class NewCwTr3PtTests
     <InlineData(1, "22.25 45.87", "22.25 91.74")>
     Public Sub ExportWritesTheReportRows(chord As Integer, front As String, back As String)
         Using form = Calculated(0, "500", "30", "43", chord, "5.00")
-            Dim path = FreshFile("export.xlsx")
-            form.SaveFileDialog2.FileName = path
-            Answering(Sub()
-                          form.btnExlFile.PerformClick()
-                          PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
-                      End Sub)
-            Dim sheet = File.ReadAllText(path)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             Assert.Equal(Numbers(Table(form.TextBox1.Text, 1)), Numbers(Pairs(sheet, 0)))
             Assert.Equal(Numbers(Table(form.TextBox1.Text, 2)), Numbers(Pairs(sheet, 3)))
             Assert.Contains(front, Numbers(Pairs(sheet, 0)))

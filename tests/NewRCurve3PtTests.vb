@@ -72,13 +72,7 @@ Public Class NewRCurve3PtTests
     <InlineData(1)>
     Public Sub ExportWritesTheReportRows(chord As Integer)
         Using form = Calculated(1, chord, "600 42 33 800 37 46")
-            Dim path = FreshFile("export.xlsx")
-            form.SaveFileDialog2.FileName = path
-            Answering(Sub()
-                          form.btnExlFile.PerformClick()
-                          PumpUntil(Function() form.btnExlFile.Text = "Exported to Excel")
-                      End Sub)
-            Dim sheet = File.ReadAllText(path)
+            Dim sheet = Exported(form.btnExlFile, form.SaveFileDialog2)
             For i = 0 To 3
                 Assert.Equal(Numbers(Table(form.TextBox1.Text, i + 1)), Numbers(Pairs(sheet, 3 * i)))
             Next

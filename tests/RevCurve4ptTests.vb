@@ -53,13 +53,7 @@ Public Class RevCurve4ptTests
     Public Sub ExportWritesTheReportRows()
         Using form As New RevCurve4pt()
             Calculated(form)
-            Dim path = FreshFile("export.xlsx")
-            form.SaveFileDialog2.FileName = path
-            Answering(Sub()
-                          form.btnExl1.PerformClick()
-                          PumpUntil(Function() form.btnExl1.Text = "Exported to Excel")
-                      End Sub)
-            Dim sheet = File.ReadAllText(path)
+            Dim sheet = Exported(form.btnExl1, form.SaveFileDialog2)
             Dim report = form.TextBox1.Text
             Dim areas = {"X1", "Y1", "Z1", "OO", "Y2", "Z2", "W2"}
             For i = 0 To areas.Length - 1

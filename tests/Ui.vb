@@ -60,6 +60,16 @@ Friend Module Ui
         Return IO.Path.Combine(folder, name)
     End Function
 
+    ''' <summary>Exports through the button, the save dialog answered with a fresh file; returns the sheet's text.</summary>
+    Friend Function Exported(button As Button, dialog As SaveFileDialog) As String
+        dialog.FileName = FreshFile("export.xlsx")
+        Answering(Sub()
+                      button.PerformClick()
+                      PumpUntil(Function() button.Text = "Exported to Excel")
+                  End Sub)
+        Return File.ReadAllText(dialog.FileName)
+    End Function
+
     ''' <summary>The report's rows whose area starts with the label (" X1 ..."), as "distance value".</summary>
     Friend Function Rows(report As String, label As String) As List(Of String)
         Return report.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries) _
