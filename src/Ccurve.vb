@@ -45,10 +45,10 @@ Public Class Ccurve
                 Dim bdUni = bUni + cUni
                 txtSelbd.Text = bdUni
             Else
-                If (txtNewbc.Text Is "") Then
+                If (txtNewbc.Text = "") Then
                     MessageBox.Show("Please enter BC value of New Machine", "Error")
                     Exit Sub
-                ElseIf (txtNewcd.Text Is "") Then
+                ElseIf (txtNewcd.Text = "") Then
                     MessageBox.Show("Please enter CD value of New Machine", "Error")
                     Exit Sub
                 ElseIf ((CDec(txtNewbc.Text) + CDec(txtNewcd.Text)) > 25) Then
@@ -93,13 +93,13 @@ Public Class Ccurve
             End If
         Catch ex As DivideByZeroException
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
-            MessageBox.Show("Pl enter numbers greater than 1", "Error")
-            MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Exit Sub
         Catch ex As Exception
-            ' Neither handler leaves the method, so the file, text box and chart steps below still
-            ' run after an error message. Only the explicit Exit Sub checks stop the calculation.
+            ' Both handlers leave the method, so the file, text box and chart steps below do not
+            ' run after an error message.
             MessageBox.Show("Please Enter Correct Data", "Error")
+            Exit Sub
         End Try
         '------------------------------------- FOOT AND EXC-----------------------------
         Dim sw As IO.StreamWriter
@@ -156,7 +156,7 @@ Public Class Ccurve
                 i += cbtxtVdist.Text
 
                 'Wrting Middle Band Distance
-                If i > txtSelbd.Text Then
+                If i > txtSelbd.Text And i - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     ' When the step jumps past BD, one extra point is written at exactly BD so the
                     ' region ends there. For example, with BD = 14.75 and a 1.00 step, the last
                     ' stepped point is 14, then i becomes 15, and 14.75 is written with the value
@@ -203,7 +203,7 @@ Public Class Ccurve
                 sw.WriteLine("OO' {0}", vbTab & i2 & vbTab & vbTab & Y2.ToString("0.00"))
                 i2 = i2 + cbtxtVdist.Text
 
-                If i2 > txtSelbd.Text Then
+                If i2 > txtSelbd.Text And i2 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     Z2 = CDec(txtSelbd.Text)
                     Dim x23 As Decimal = (((500 / R222) * txtSelbc.Text) / txtSelbd.Text) * (Z2 ^ 2) - ((500 / R222) * ((Z2 - txtSelcd.Text) ^ 2))
                     Dim y23 As Decimal = ((500 / R112) * ((txtSelbd.Text - Z2) ^ 2) * (txtSelcd.Text / txtSelbd.Text))
@@ -302,7 +302,7 @@ Public Class Ccurve
                 i4 += cbtxtVdist.Text
 
                 'Wrting Middle Band Distance
-                If i4 > txtSelbd.Text Then
+                If i4 > txtSelbd.Text And i4 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     Y4 = CDec(txtSelbd.Text)
                     Z4 = (((500 / R114) * txtSelbc.Text) / txtSelbd.Text) * (Y4 ^ 2) - ((500 / R114) * ((Y4 - txtSelcd.Text) ^ 2))
                     Chart1.Series("Versine").Points.AddXY(Y4, Z4.ToString("0.00"))
@@ -344,7 +344,7 @@ Public Class Ccurve
                 i5 += cbtxtVdist.Text
 
                 'Wrting Middle Band Distance
-                If i5 > txtSelbd.Text Then
+                If i5 > txtSelbd.Text And i5 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     Z5 = CDec(txtSelbd.Text)
                     x20 = (((500 / R225) * txtSelbc.Text) / txtSelbd.Text) * (Z5 ^ 2) - ((500 / R225) * ((Z5 - txtSelcd.Text) ^ 2))
                     y20 = (500 / R115) * ((txtSelbd.Text - Z5) ^ 2) * (txtSelcd.Text / txtSelbd.Text)
@@ -432,6 +432,7 @@ Public Class Ccurve
         ' Ticks before the bar reaches its maximum only advance the bar by 10. Timer1 keeps its
         ' default 100 ms interval.
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
+            Timer1.Stop()
             'create an instance of the Excel Object
             ObjExcel = New Microsoft.Office.Interop.Excel.Application
             'add a new workbook
@@ -500,7 +501,7 @@ Public Class Ccurve
                     ObjExcel.ActiveCell.Offset(1, 0).Activate()
                     i += cbtxtVdist.Text
                     'Wrting Middle Band Distance
-                    If i > txtSelbd.Text Then
+                    If i > txtSelbd.Text And i - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                         Y = CDec(txtSelbd.Text)
                         X1 = (((500 / R11) * txtSelbc.Text) / txtSelbd.Text) * (Y ^ 2) - ((500 / R11) * (Y - txtSelcd.Text) ^ 2)
                         ObjExcel.ActiveCell.Range("A2", "B2").Value = New Object() {Y, X1.ToString("0.00")}
@@ -545,7 +546,7 @@ Public Class Ccurve
                     ObjExcel.ActiveCell.Offset(1, 0).Activate()
                     i4 += cbtxtVdist.Text
                     'Wrting Middle Band Distance
-                    If i4 > txtSelbd.Text Then
+                    If i4 > txtSelbd.Text And i4 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                         Y4 = CDec(txtSelbd.Text)
                         Dim x43 As Decimal = (((500 / R224) * txtSelbc.Text) / txtSelbd.Text) * (Y4 ^ 2) - ((500 / R224) * (Y4 - txtSelcd.Text) ^ 2)
                         Dim y43 As Decimal = ((500 / R114) * ((txtSelbd.Text - Y4) ^ 2) * (txtSelcd.Text / txtSelbd.Text))
@@ -598,8 +599,6 @@ Public Class Ccurve
             Catch ex As Exception
                 MessageBox.Show("An unknown errorr occured", "Error")
             End Try
-            ' The timer is stopped inside this branch, so the workbook is built once per start.
-            Timer1.Stop()
 
             '-------------------
             LoadingFormm.Hide()
