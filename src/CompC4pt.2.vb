@@ -6,9 +6,8 @@ Partial Public Class CompC4pt
     Private Sub btnAddVal_Click(sender As Object, e As EventArgs) Handles btnAddVal.Click
         Dim ab, bc, cd, ad, ac, bd As Decimal
 
-        ' A Return inside this Try leaves the whole handler before the file is touched. An
-        ' exception caught below does not return, so the file sections still run with whatever the
-        ' txtSel and radius boxes hold.
+        ' A Return inside this Try, or an exception caught below, leaves the whole handler before
+        ' the file is touched.
         Try
 
             If cbTes1.SelectedIndex = -1 Then
@@ -166,8 +165,10 @@ Partial Public Class CompC4pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Return
         Catch ex As Exception
             MessageBox.Show("Please Enter Correct Data", "Error")
+            Return
 
         End Try
 
