@@ -15,6 +15,7 @@ Partial Public Class CompC4pt
             ' message boxes below are open.
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = Me.btnExl1.Text
             Try
                 Me.btnExl1.Text = "Please Wait......"
                 'Check file exists
@@ -51,6 +52,7 @@ Partial Public Class CompC4pt
 
                 xlBook = xlApp.Workbooks.Add(misValue)
                 xlSheet = xlBook.Sheets("sheet1")
+                Dim filled As Boolean = True
                 Try
                     '=======================================LEFT/NEGATIVE CURVE ON RIGHT================================================================================================================
                     Dim vdist As Decimal = CDec(cbtxtVdist.Text)
@@ -261,8 +263,9 @@ Partial Public Class CompC4pt
 
                     Console.ReadLine()
                 Catch ex As Exception
-                    ' A failure ends only this table. The following tables still run, and the
-                    ' workbook is still saved with the rows already written.
+                    ' A failure ends only this table. The following tables still run, but no
+                    ' workbook is saved.
+                    filled = False
                     MessageBox.Show("An unknown errorr occured", "Error")
                 End Try
 
@@ -424,6 +427,7 @@ Partial Public Class CompC4pt
                     Console.ReadLine()
 
                 Catch ex As Exception
+                    filled = False
                     MessageBox.Show("An unknown errorr occured", "Error")
                 End Try
 
@@ -548,28 +552,33 @@ Partial Public Class CompC4pt
                     End If
                     Console.ReadLine()
                 Catch ex As Exception
+                    filled = False
                     MessageBox.Show("An unknown errorr occured", "Error")
                 End Try
 
                 ' Centres every column of the sheet, after all three tables have been written.
                 xlSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
                 ' Same path as the file deleted above.
-                xlBook.SaveAs("C:\Tempp\Sample.xlsx", misValue, misValue, misValue, misValue, misValue, Excel.XlSaveAsAccessMode.xlNoChange, misValue, misValue, misValue, misValue, misValue)
-                xlBook.Close(misValue, misValue, misValue)
-                xlApp.Quit()
+                Try
+                    If Not filled Then Throw New InvalidOperationException()
+                    xlBook.SaveAs("C:\Tempp\Sample.xlsx", misValue, misValue, misValue, misValue, misValue, Excel.XlSaveAsAccessMode.xlNoChange, misValue, misValue, misValue, misValue, misValue)
+                Finally
+                    xlBook.Close(False, misValue, misValue)
+                    xlApp.Quit()
 
-                releaseObject(xlApp)
-                releaseObject(xlBook)
-                releaseObject(xlSheet)
+                    releaseObject(xlApp)
+                    releaseObject(xlBook)
+                    releaseObject(xlSheet)
+                End Try
 
                 Me.btnExl1.Text = "Exported to Excel"
                 ' After a successful export, the button is disabled here.
                 Me.btnExl1.Enabled = False
 
             Catch ex As Exception
-
-                ' Failures in the file steps, Excel startup or SaveAs land here. The button text
-                ' then stays "Please Wait......".
+                Me.btnExl1.Text = exportText
+                ' Failures in the file steps, Excel startup, a table or SaveAs land here, and the
+                ' button gets its text back.
                 MessageBox.Show("Failed to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
