@@ -31,8 +31,8 @@ Partial Public Class CompC4pt
             fi.Attributes = FileAttributes.Temporary
             Console.WriteLine("Temp file created at" & retval)
 
-            ' The path appears as the dialog's title, with "filename" as the message text.
-            MsgBox("filename", MsgBoxStyle.OkOnly, retval)
+            ' The path appears as the message text, with "filename" as the dialog's title.
+            MsgBox(retval, MsgBoxStyle.OkOnly, "filename")
         Catch ex As Exception
             Console.WriteLine("Unable to create temp file or set its attributes" & ex.Message)
         End Try
