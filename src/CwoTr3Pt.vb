@@ -149,12 +149,14 @@ Public Class CwoTr3Pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Exit Sub
         Catch ex As Exception
             MessageBox.Show("An unknown errror occured", "Error")
+            Exit Sub
         End Try
 
-        ' This is also reached after an exception above was caught and reported. The listing and
-        ' charts then run with whatever the Sel boxes and inputs already hold.
+        ' This is reached only when the checks above finished without an exception. The listing
+        ' and charts then run with what the Sel boxes and inputs now hold.
         If cbChodSel.SelectedIndex = -1 Then
             MessageBox.Show("Please Select Chord Points", "Error")
             Exit Sub
@@ -309,11 +311,12 @@ Public Class CwoTr3Pt
                         vx = ((500 / r2) * txtSelbc.Text / txtSelbd.Text * (df ^ 2)) - ((500 / r2) * ((df - txtSelcd.Text) ^ 2))
                         Chart1.Series("Versine").Points.AddXY(df, vx.ToString("0.00"))
                         df = df + cbtxtVdist.Text
-                        ' The charts add the BD endpoint without the equality test used in the
+                        ' The charts add the BD endpoint with the equality test used in the
                         ' listing.
                         If df > txtSelbd.Text Then
                             dfi = txtSelbd.Text
                             vad = ((500 / r2) * txtSelbc.Text / txtSelbd.Text * (dfi ^ 2)) - ((500 / r2) * ((dfi - txtSelcd.Text) ^ 2))
+                            If (vad = vx) Then Exit Do
                             Chart1.Series("Versine").Points.AddXY(dfi, vad.ToString("0.00"))
                         End If
                     Loop
@@ -347,6 +350,7 @@ Public Class CwoTr3Pt
                         If df > txtSelbd.Text Then
                             dfi = txtSelbd.Text
                             vd = ((500 / r2) * (txtSelbd.Text - dfi) ^ 2 * (txtSelcd.Text / txtSelbd.Text))
+                            If (vd = vx) Then Exit Do
                             Chart2.Series("Versine").Points.AddXY(dfi, vd.ToString("0.00"))
                         End If
                     Loop
@@ -489,6 +493,7 @@ Public Class CwoTr3Pt
                         If df > txtSelad.Text Then
                             dfi = txtSelad.Text
                             vad = ((500 / r2) * txtSelac.Text / txtSelad.Text * (dfi ^ 2)) - ((500 / r2) * ((dfi - txtSelcd.Text) ^ 2))
+                            If (vad = vx) Then Exit Do
                             Chart1.Series("Versine").Points.AddXY(dfi, vad.ToString("0.00"))
                         End If
                     Loop
@@ -521,6 +526,7 @@ Public Class CwoTr3Pt
                         If df > txtSelad.Text Then
                             dfi = txtSelad.Text
                             vd = ((500 / r2) * ((txtSelad.Text - dfi) ^ 2) * (txtSelcd.Text / txtSelad.Text))
+                            If (vd = vx) Then Exit Do
                             Chart2.Series("Versine").Points.AddXY(dfi, vd.ToString("0.00"))
                         End If
                     Loop
@@ -565,6 +571,7 @@ Public Class CwoTr3Pt
             Timer1.Stop()
             LoadingFormm.Hide()
 
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -577,6 +584,7 @@ Public Class CwoTr3Pt
                     xlsheet = New Excel.Application()
                     xlbook = xlsheet.Workbooks.Add(placeav)
                     ssheet = xlbook.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         ' Declare variables
@@ -647,6 +655,7 @@ Public Class CwoTr3Pt
                             End If
                         Loop
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errrrr occured", "Errrr")
                     End Try
 
@@ -695,24 +704,32 @@ Public Class CwoTr3Pt
                         Loop
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
                     ssheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter           'centre aligningthe values 
                     ' The sheet is saved first, then the workbook is closed and Excel quit, before
                     ' the COM references are released.
-                    ssheet.SaveAs(SaveFileDialog2.FileName)
-                    xlbook.Close()
-                    xlsheet.Quit()
-                    ' Each COM object is released so the Excel process can exit after Quit.
-                    releaseObject(xlsheet)
-                    releaseObject(xlbook)
-                    releaseObject(ssheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        ssheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        xlbook.Close(False)
+                        xlsheet.Quit()
+                        ' Each COM object is released so the Excel process can exit after Quit.
+                        releaseObject(xlsheet)
+                        releaseObject(xlbook)
+                        releaseObject(ssheet)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
@@ -775,6 +792,7 @@ Public Class CwoTr3Pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer2.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -787,6 +805,7 @@ Public Class CwoTr3Pt
                     xlsheet = New Excel.Application()
                     xlbook = xlsheet.Workbooks.Add(placeav)
                     ssheet = xlbook.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         ' Declare variables
@@ -852,6 +871,7 @@ Public Class CwoTr3Pt
                             End If
                         Loop
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errrrr occured", "Errrr")
                     End Try
 
@@ -900,21 +920,29 @@ Public Class CwoTr3Pt
                         Loop
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
                     ssheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
-                    ssheet.SaveAs(SaveFileDialog2.FileName)
-                    xlbook.Close()
-                    xlsheet.Quit()
-                    releaseObject(xlsheet)
-                    releaseObject(xlbook)
-                    releaseObject(ssheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        ssheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        xlbook.Close(False)
+                        xlsheet.Quit()
+                        releaseObject(xlsheet)
+                        releaseObject(xlbook)
+                        releaseObject(ssheet)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
