@@ -13,7 +13,7 @@ Public Class CwoTr4pt
     ''' Validates the inputs, fills the Sel boxes and computes the versine ratio. It then writes two
     ''' tables to the temp file: X by distance from SC and W by distance from CS. An Exit Sub in the
     ''' first Try returns before the file is touched, so TextBox1 keeps the previous result. A
-    ''' caught exception does not return, and the file step still runs.
+    ''' caught exception returns there too.
     ''' </summary>
     Private Sub btnAddVal_Click(sender As Object, e As EventArgs) Handles btnAddVal.Click
         Dim csmab As Decimal
@@ -158,8 +158,10 @@ Public Class CwoTr4pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Exit Sub
         Catch ex As Exception
             MessageBox.Show("Please Enter Transition Values", "Error")
+            Exit Sub
         End Try
         '------------------------checking file-------------------------
         Dim sw As StreamWriter
@@ -471,6 +473,7 @@ Public Class CwoTr4pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -484,6 +487,7 @@ Public Class CwoTr4pt
                     ' The sheet is looked up by the name sheet1, so that must match the first
                     ' sheet's name in a new workbook.
                     oSheet = oBooks.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         Dim sd As Decimal = 0
@@ -612,6 +616,7 @@ Public Class CwoTr4pt
                         End If
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     ' Back to A4, so the W table starts at row 5 beside the X table.
@@ -710,24 +715,32 @@ Public Class CwoTr4pt
                         End If
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
-                    oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
-                    oSheet.SaveAs(SaveFileDialog2.FileName)
-                    ' The workbook is closed and Excel quit before the COM references are
-                    ' released.
-                    oBooks.Close()
-                    oExcel.Quit()
-                    releaseObject(oExcel)
-                    releaseObject(oBooks)
-                    releaseObject(oSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
+                        oSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        ' The workbook is closed and Excel quit before the COM references are
+                        ' released.
+                        oBooks.Close(False)
+                        oExcel.Quit()
+                        releaseObject(oExcel)
+                        releaseObject(oBooks)
+                        releaseObject(oSheet)
+                    End Try
                     MsgBox("Successfully saved " + vbCrLf + "File is saved at :" + SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' Nothing in this form re-enables the button, so only one export happens while
                     ' this form instance lives.
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
