@@ -98,13 +98,15 @@ Public Class Form21
             ' with R 500 gives 3.78 × 10.97 / 1000 × 1000 = 41.46660 mm.
             Dim H As Decimal = (txtSelbc.Text * txtSelcd.Text) / (2 * Radias) * 1000
             txtHanswer.Text = H.ToString("0.00000")
-            ' Out-of-range transitions only warn, and the calculation carries on. Empty text makes
-            ' CDec throw, which lands in the general catch below.
+            ' An out-of-range transition shows its message and ends the calculation. Empty text
+            ' makes CDec throw, which lands in the general catch below.
             If CDec(txtTran1.Text) < 25 Or CDec(txtTran1.Text) > 200 Then
                 MessageBox.Show("Value of Transition 1 Should be Between 25 to 200", "Error")
+                Exit Sub
             End If
             If CDec(txtTran2.Text) < 25 Or CDec(txtTran2.Text) > 200 Then
                 MessageBox.Show("Value of Transition 2 Should be Between 25 to 200", "Error")
+                Exit Sub
             End If
 
             Dim tran1 As Decimal = txtTran1.Text
@@ -134,13 +136,13 @@ Public Class Form21
         Catch DivByZero As DivideByZeroException
             ' Decimal division throws on a zero radius or a zero transition.
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
-            MessageBox.Show("Pl enter numbers greater than 1", "Error")
-            MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Exit Sub
         Catch e2 As Exception
-            ' Any other failure, such as empty or non-numeric text, ends here. Execution then
-            ' continues to the file blocks below, which read whatever the text boxes hold.
+            ' Any other failure, such as empty or non-numeric text, ends here. The handler then
+            ' stops, so no file or chart is made from the text boxes.
             MessageBox.Show("Please Enter Transition Values", "Error")
+            Exit Sub
         End Try
 
         'Text file, region X, P, Y
@@ -227,8 +229,8 @@ Public Class Form21
                 myStreamWriter.WriteLine("value of Hx {0}", vbTab & counter & vbTab & vbTab & Versine.ToString("0.00"))
                 counter = counter + cbtxtVdist.Text
                 ' When the stride overshoots BD, an extra row is written at exactly BD. If a
-                ' stride lands on BD itself, that row is written by the loop and again here.
-                If counter > txtSelbd.Text Then
+                ' stride lands on BD itself, that row is written by the loop only.
+                If counter > txtSelbd.Text And counter - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     counter2 = txtSelbd.Text
                     Dim Versine2 As Decimal = (txtKval1.Text * ((counter2 ^ 3)) / txtSelbd.Text * txtSelbc.Text) - (txtKval1.Text * ((counter2 - txtSelcd.Text) ^ 3))
                     myStreamWriter.WriteLine("value of Hx {0}", vbTab & counter2 & vbTab & vbTab & Versine2.ToString("0.00"))
@@ -509,7 +511,7 @@ Public Class Form21
                 counter = counter + cbtxtVdist.Text
 
 
-                If counter > txtSelbd.Text Then
+                If counter > txtSelbd.Text And counter - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     counter2 = txtSelbd.Text
 
                     Dim Versine2 As Decimal = (txtKval1.Text * ((counter2 ^ 3)) / txtSelbd.Text * txtSelbc.Text) - (txtKval1.Text * ((counter2 - txtSelcd.Text) ^ 3))
@@ -773,6 +775,7 @@ Public Class Form21
 
         LoadingFormm.ProgressBar1.Increment(10)
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
+            Timer1.Stop()
             ' The workbook is built on the UI thread inside this tick. Excel is made visible only
             ' at the end, and the workbook is left unsaved for the user.
             Dim ExcelApplication As New Excel.Application
@@ -886,7 +889,7 @@ Public Class Form21
                     counter = counter + cbtxtVdist.Text
 
 
-                    If counter > txtSelbd.Text Then
+                    If counter > txtSelbd.Text And counter - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                         counter2 = txtSelbd.Text
 
                         Dim Versine2 As Decimal = (txtKval1.Text * ((counter2 ^ 3)) / txtSelbd.Text * txtSelbc.Text) - (txtKval1.Text * ((counter2 - txtSelcd.Text) ^ 3))
@@ -913,8 +916,8 @@ Public Class Form21
 
                     counter = counter + cbtxtVdist.Text
 
-                    ' Here >= is used, so a stride landing exactly on L1 also gets the L1 row.
-                    If counter >= Tran1 Then
+                    ' As in the text file, a stride landing exactly on L1 gets its row from the Y loop.
+                    If counter > Tran1 Then
                         LastYVer = Tran1
                         Dim Versine2 As Decimal = (txtKval1.Text * ((txtSelbd.Text - ZTo0Ver) ^ 3)) / txtSelbd.Text * txtSelcd.Text - (txtKval1.Text * ((txtSelcd.Text - ZTo0Ver) ^ 3))
                         Dim Versine5 As Decimal = txtHanswer.Text - Versine2
@@ -1080,7 +1083,7 @@ Public Class Form21
                     counter = counter + cbtxtVdist.Text
 
 
-                    If counter >= Tran2 Then
+                    If counter > Tran2 Then
                         LastYVer = Tran2
                         Dim Versine2 As Decimal = (txtKval2.Text * ((txtSelbd.Text - ZTo0Ver) ^ 3)) / txtSelbd.Text * txtSelcd.Text - (txtKval2.Text * ((txtSelcd.Text - ZTo0Ver) ^ 3))
                         Dim Pwer As Decimal = (Versine1 + Versine2) / 2
@@ -1147,8 +1150,6 @@ Public Class Form21
 
             End Try
 
-            ' The timer is stopped only after both regions are written.
-            Timer1.Stop()
             LoadingFormm.Hide()
             ExcelApplication.Visible = True
         End If
