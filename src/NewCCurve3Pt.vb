@@ -157,12 +157,12 @@ Partial Public Class NewCCurve3Pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Return
         Catch ex As Exception
             MessageBox.Show("An unknown errror occured", "Error")
+            Return
         End Try
 
-        ' Checked again because an exception in the block above is caught and execution continues
-        ' here. That exception may have been raised before the earlier check ran.
         If cbChodSel.SelectedIndex = -1 Then
             MessageBox.Show("Please Select Chord Points", "Error")
             Return
@@ -285,7 +285,7 @@ Partial Public Class NewCCurve3Pt
                         ' This end-point test compares positions rather than values. If the
                         ' previous row sat exactly on BD, start1 minus one interval equals BD and
                         ' the extra end row is skipped.
-                        If start2 = start1 - Val(cbtxtVdist.Text) Then Exit While
+                        If start2 = start1 - CDec(cbtxtVdist.Text) Then Exit While
                         contentfile.WriteLine("{0}", "OO' " & vbTab & start2 & vbTab & vbTab & res.ToString("0.00"))
                     End If
                 End While
@@ -376,6 +376,7 @@ Partial Public Class NewCCurve3Pt
                     If start1 > CDbl(txtSelbd.Text) Then
                         start2 = CDec(txtSelbd.Text)
                         Dim res1 As Decimal = ((500 / radias1) * CDbl(txtSelbc.Text) / CDbl(txtSelbd.Text) * (start2 ^ (2))) - ((500 / radias1) * ((start2 - CDbl(txtSelcd.Text)) ^ (2)))
+                        If res1 = resX1 Then Exit While
                         Chart1.Series("Versine").Points.AddXY(start2, res1.ToString("0.00"))
                     End If
                 End While
@@ -416,6 +417,7 @@ Partial Public Class NewCCurve3Pt
                         res11 = ((500 / radias4) * CDbl(txtSelbc.Text) / CDbl(txtSelbd.Text)) * (start2 ^ (2)) - ((500 / (radias4)) * ((start2 - CDbl(txtSelcd.Text)) ^ (2)))
                         res12 = ((500 / radias3) * (((CDbl(txtSelbd.Text) - start2) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelbd.Text))))
                         Dim res = (res11 + res12)
+                        If start2 = start1 - CDec(cbtxtVdist.Text) Then Exit While
                         Chart2.Series("Versine").Points.AddXY(start2, res.ToString("0.00"))
                     End If
                 End While
@@ -439,7 +441,7 @@ Partial Public Class NewCCurve3Pt
                     Chart3.Series("Versine").Points.AddXY(start1, res1.ToString("0.00"))
                     start1 += CDbl(cbtxtVdist.Text)
                 End While
-                While ((start1 > CDbl(txtSelcd.Text)) And (start1 < CDbl(txtSelbd.Text)))
+                While ((start1 > CDbl(txtSelcd.Text)) And (start1 <= CDbl(txtSelbd.Text)))
                     Dim res1 As Decimal
                     res1 = (((500 / radias3) * (((CDbl(txtSelbd.Text) - start1) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelbd.Text)))))
                     Chart3.Series("Versine").Points.AddXY(start1, res1.ToString("0.00"))
@@ -448,6 +450,7 @@ Partial Public Class NewCCurve3Pt
                         start2 = CDec(txtSelbd.Text)
                         Dim res2 As Decimal
                         res2 = (((500 / radias3) * (((CDbl(txtSelbd.Text) - start2) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelbd.Text)))))
+                        If res2 = res1 Then Exit While
                         Chart3.Series("Versine").Points.AddXY(start2, res2.ToString("0.00"))
                     End If
                 End While
@@ -548,7 +551,7 @@ Partial Public Class NewCCurve3Pt
                         res11 = ((500 / radias4) * CDbl(txtSelac.Text) / CDbl(txtSelad.Text)) * (start2 ^ (2)) - ((500 / (radias4)) * ((start2 - CDbl(txtSelcd.Text)) ^ (2)))
                         res12 = ((500 / radias3) * (((CDbl(txtSelad.Text) - start2) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelad.Text))))
                         Dim res = (res11 + res12)
-                        If start2 = start1 - Val(cbtxtVdist.Text) Then Exit While
+                        If start2 = start1 - CDec(cbtxtVdist.Text) Then Exit While
                         contentfile.WriteLine("{0}", "OO' " & vbTab & start2 & vbTab & vbTab & res.ToString("0.00"))
                     End If
                 End While
@@ -625,6 +628,7 @@ Partial Public Class NewCCurve3Pt
                     If start1 > CDbl(txtSelad.Text) Then
                         start2 = CDec(txtSelad.Text)
                         Dim res1 As Decimal = ((500 / radias1) * CDbl(txtSelac.Text) / CDbl(txtSelad.Text) * (start2 ^ (2))) - ((500 / radias1) * ((start2 - CDbl(txtSelcd.Text)) ^ (2)))
+                        If res1 = resX1 Then Exit While
                         Chart1.Series("Versine").Points.AddXY(start2, res1.ToString("0.00"))
                     End If
                 End While
@@ -663,6 +667,7 @@ Partial Public Class NewCCurve3Pt
                         res11 = ((500 / radias4) * CDbl(txtSelac.Text) / CDbl(txtSelad.Text)) * (start2 ^ (2)) - ((500 / (radias4)) * ((start2 - CDbl(txtSelcd.Text)) ^ (2)))
                         res12 = ((500 / radias3) * (((CDbl(txtSelad.Text) - start2) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelad.Text))))
                         Dim res = (res11 + res12)
+                        If start2 = start1 - CDec(cbtxtVdist.Text) Then Exit While
                         Chart2.Series("Versine").Points.AddXY(start2, res.ToString("0.00"))
                     End If
                 End While
@@ -685,7 +690,7 @@ Partial Public Class NewCCurve3Pt
                     Chart3.Series("Versine").Points.AddXY(start1, res1.ToString("0.00"))
                     start1 += CDbl(cbtxtVdist.Text)
                 End While
-                While ((start1 > CDbl(txtSelcd.Text)) And (start1 < CDbl(txtSelad.Text)))
+                While ((start1 > CDbl(txtSelcd.Text)) And (start1 <= CDbl(txtSelad.Text)))
                     Dim res1 As Decimal
                     res1 = (((500 / radias3) * (((CDbl(txtSelad.Text) - start1) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelad.Text)))))
                     Chart3.Series("Versine").Points.AddXY(start1, res1.ToString("0.00"))
@@ -694,6 +699,7 @@ Partial Public Class NewCCurve3Pt
                         start2 = CDec(txtSelad.Text)
                         Dim res2 As Decimal
                         res2 = (((500 / radias3) * (((CDbl(txtSelad.Text) - start2) ^ (2)))) * ((CDbl(txtSelcd.Text) / (CDbl(txtSelad.Text)))))
+                        If res2 = res1 Then Exit While
                         Chart3.Series("Versine").Points.AddXY(start2, res2.ToString("0.00"))
                     End If
                 End While
