@@ -5,8 +5,8 @@ Partial Public Class NewCwTr3Pt
     ''' <summary>
     ''' Validates the machine and curve inputs, fills the selected-chord and H boxes, then writes
     ''' the versine report and draws both charts. A validation failure returns before anything is
-    ''' written. An exception caught in the first Try block does not stop the method, so the report
-    ''' and charts are still built from whatever the boxes hold at that point.
+    ''' written. An exception caught in the first Try block also returns before the report and
+    ''' charts are built.
     ''' </summary>
     Private Sub btnAddVal_Click(sender As Object, e As EventArgs) Handles btnAddVal.Click
 
@@ -238,12 +238,13 @@ Partial Public Class NewCwTr3Pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
-
+            Return
 
         Catch ex As Exception
-            ' Non-numeric text makes CDec throw and lands here. Execution then carries on into the
+            ' Non-numeric text makes CDec throw and lands here. The method then returns before the
             ' report section below.
             MessageBox.Show("An unknown errror occured", "Error")
+            Return
         End Try
 
         '''''''''Writing to a File'''''''''''''
@@ -417,9 +418,9 @@ Partial Public Class NewCwTr3Pt
 
                         Hr = Hr + cbtxtVdist.Text
 
-                        ' Overshooting LP clamps the last row to LP and writes the full H, so the
-                        ' section always ends exactly on LP.
-                        If XArea > LP Then
+                        ' Reaching or overshooting LP clamps the last row to LP and writes the
+                        ' full H, so the section always ends exactly on LP.
+                        If XArea >= LP Then
                             XArea = LP
                             Hy = txtHanswer.Text
                             Hz = 0
@@ -566,7 +567,7 @@ Partial Public Class NewCwTr3Pt
                         Hu = Hu + cbtxtVdist.Text
 
                         ' The row at LR is written with 0.
-                        If XArea2 > LR Then
+                        If XArea2 >= LR Then
                             XArea2 = LR
                             Ha = 0
 
@@ -668,6 +669,7 @@ Partial Public Class NewCwTr3Pt
                         Dist = txtSelbd.Text
                         Hy = ((Kval1 * (Dist ^ 3) / txtSelbd.Text * txtSelbc.Text) - (Kval1 * ((Dist - txtSelcd.Text) ^ 3)))
 
+                        If Hy = Hx Then Exit While
                         Chart1.Series("Versine").Points.AddXY(Dist, Hy.ToString("0.00"))
 
                     End If
@@ -722,7 +724,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hr = Hr + cbtxtVdist.Text
 
-                        If XArea > LP Then
+                        If XArea >= LP Then
                             XArea = LP
                             Hy = txtHanswer.Text
                             Hz = 0
@@ -865,7 +867,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hu = Hu + cbtxtVdist.Text
 
-                        If XArea2 > LR Then
+                        If XArea2 >= LR Then
                             XArea2 = LR
                             Ha = 0
                             '''Height ABC2
@@ -1037,7 +1039,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hr = Hr + cbtxtVdist.Text
 
-                        If XArea > LP Then
+                        If XArea >= LP Then
                             XArea = LP
                             Hy = txtHanswer.Text
                             Hz = 0
@@ -1163,7 +1165,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hu = Hu + cbtxtVdist.Text
 
-                        If XArea2 > LR Then
+                        If XArea2 >= LR Then
                             XArea2 = LR
                             Ha = 0
 
@@ -1262,6 +1264,7 @@ Partial Public Class NewCwTr3Pt
                         Dist = txtSelad.Text
                         Hy = ((Kval1 * (Dist ^ 3) / txtSelad.Text * txtSelac.Text) - (Kval1 * ((Dist - txtSelcd.Text) ^ 3)))
 
+                        If Hy = Hx Then Exit While
                         Chart1.Series("Versine").Points.AddXY(Dist, Hy.ToString("0.00"))
 
                     End If
@@ -1316,7 +1319,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hr = Hr + cbtxtVdist.Text
 
-                        If XArea > LP Then
+                        If XArea >= LP Then
                             XArea = LP
                             Hy = txtHanswer.Text
                             Hz = 0
@@ -1458,7 +1461,7 @@ Partial Public Class NewCwTr3Pt
 
                         Hu = Hu + cbtxtVdist.Text
 
-                        If XArea2 > LR Then
+                        If XArea2 >= LR Then
                             XArea2 = LR
                             Ha = 0
                             '''Height ABC2
