@@ -10,6 +10,7 @@ Partial Public Class NewCwTr3Pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -27,6 +28,7 @@ Partial Public Class NewCwTr3Pt
                     ' The sheet is looked up by name. If the new workbook has no sheet of that
                     ' name, the outer Catch reports the failure.
                     xlWorkSheet = xlWorkBook.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     'This is the For The Transition Curve Calculation 
                     Try
@@ -84,9 +86,9 @@ Partial Public Class NewCwTr3Pt
                         xlApp.Range("B3").EntireColumn.HorizontalAlignment = Excel.Constants.xlCenter
 
                         ' Each text box is converted to a number where it is used, so non-numeric
-                        ' text raises an exception that the Catch below reports. The workbook is
-                        ' still saved with the rows already written. A step of zero in cbtxtVdist
-                        ' never advances x, so every loop here needs a positive step.
+                        ' text raises an exception that the Catch below reports, and no workbook is
+                        ' saved. A step of zero in cbtxtVdist never advances x, so every loop here
+                        ' needs a positive step.
                         While x <= txtSelcd.Text
                             ' ^ is evaluated first, then * and / from left to right, so this is
                             ' K*x^3*bc/bd. For txtKval1 = 0.5, x = 2, bd = 10, bc = 4 it gives
@@ -168,7 +170,7 @@ Partial Public Class NewCwTr3Pt
                                 ' The last row is always clamped to exactly Tsum and shows the
                                 ' full txtHanswer value, even when Tsum is not a multiple of the
                                 ' step.
-                                If x > Tsum Then
+                                If x >= Tsum Then
                                     x = Tsum
                                     Hans2 = txtHanswer.Text
                                     w = 0
@@ -189,6 +191,7 @@ Partial Public Class NewCwTr3Pt
                             End If
                         End While
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errrrr occured", "Errrr")
                     End Try
 
@@ -309,6 +312,7 @@ Partial Public Class NewCwTr3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     Timer1.Stop()
@@ -316,18 +320,25 @@ Partial Public Class NewCwTr3Pt
                     ' the spacer column C.
                     xlWorkSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
 
-                    xlWorkSheet.SaveAs(SaveFileDialog2.FileName, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue)
-                    xlWorkBook.Close()
-                    xlApp.Quit()
-                    releaseObject(xlApp)
-                    releaseObject(xlWorkBook)
-                    releaseObject(xlWorkSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        xlWorkSheet.SaveAs(SaveFileDialog2.FileName, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue, misValue)
+                    Finally
+                        xlWorkBook.Close(False)
+                        xlApp.Quit()
+                        releaseObject(xlApp)
+                        releaseObject(xlWorkBook)
+                        releaseObject(xlWorkSheet)
+                    End Try
                     MsgBox("Successfully saved " & vbNewLine & "File is saved at :" & SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' Disabling the button prevents a second export from this form.
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
