@@ -14,6 +14,7 @@ Partial Public Class NewCwTr3Pt
             ' save dialog is open.
             Timer2.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -27,6 +28,7 @@ Partial Public Class NewCwTr3Pt
                     Dim wSheet As Excel.Worksheet
                     wBook = xlApp.Workbooks.Add(misValue)
                     wSheet = wBook.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
 
@@ -187,7 +189,7 @@ Partial Public Class NewCwTr3Pt
 
                                 ' The last row is clamped to ans = tran1 + selad and shows H
                                 ' itself.
-                                If x > ans Then
+                                If x >= ans Then
                                     x = ans
                                     ydtm2 = txtHanswer.Text
                                     radius2 = 0
@@ -219,8 +221,8 @@ Partial Public Class NewCwTr3Pt
                         End While
                     Catch ex As Exception
                         ' Any parse or calculation error ends the left table here. The right table
-                        ' is still attempted, and the workbook is still saved with the rows
-                        ' already written.
+                        ' is still attempted, but no workbook is saved.
+                        filled = False
                         MessageBox.Show("An unknown errrrr occured", "Errrr")
                     End Try
                     'calculate right part Cd-Ct
@@ -361,27 +363,34 @@ Partial Public Class NewCwTr3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
                     wSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter 'center the column
 
-                    wSheet.SaveAs(SaveFileDialog2.FileName)
-
-                    ' The workbook is closed and Excel quit before the references are passed to
-                    ' releaseObject.
-                    wBook.Close()
-                    xlApp.Quit()
-                    releaseObject(xlApp)
-                    releaseObject(wBook)
-                    releaseObject(wSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        wSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        ' The workbook is closed and Excel quit before the references are passed to
+                        ' releaseObject.
+                        wBook.Close(False)
+                        xlApp.Quit()
+                        releaseObject(xlApp)
+                        releaseObject(wBook)
+                        releaseObject(wSheet)
+                    End Try
 
                     MsgBox("Successfully saved " & vbNewLine & "File is saved at :" & SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' Disabling the button stops a second export from the same form.
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
