@@ -289,13 +289,13 @@ Partial Public Class NewRCurve3Pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
-
+            Return
         Catch ex As Exception
 
-            ' Any other failure in the block above, such as text that is not a number, only
-            ' shows this message. Control then falls through to the report part below, which
-            ' still runs.
+            ' Any other failure in the block above, such as text that is not a number, shows
+            ' this message and leaves the handler, so the report part below does not run.
             MessageBox.Show("An unknown errror occured", "Error")
+            Return
         End Try
 
 
@@ -1211,7 +1211,7 @@ Partial Public Class NewRCurve3Pt
 
                         NOX = txtSelbd.Text
                         HX111 = (C11N * ((NOX) ^ 3) / CDbl(txtSelbd.Text) * CDbl(txtSelbc.Text)) - (C11N * (NOX - CDbl(txtSelcd.Text)) ^ 3)
-                        Chart1.Series("Versine").Points.AddXY(NOX, HX111.ToString("0.00"))
+                        If HX111 <> HX11 Then Chart1.Series("Versine").Points.AddXY(NOX, HX111.ToString("0.00"))
 
                     End If
 
@@ -1583,7 +1583,7 @@ Partial Public Class NewRCurve3Pt
                                 ' At BD the first-curve term is zero, so the point is the
                                 ' negated second-curve value.
                                 HZZ00 = C21N * (DST2Z - CDbl(txtSelcd.Text)) ^ 3 - C21N * DST2Z ^ 3 / CDbl(txtSelbd.Text) * CDbl(txtSelbc.Text)
-                                Chart3.Series("Versine").Points.AddXY(DST2Z, HZZ00.ToString("0.00"))
+                                If HZZ00 <> DST1R1 Then Chart3.Series("Versine").Points.AddXY(DST2Z, HZZ00.ToString("0.00"))
 
                             End If
 
@@ -2630,7 +2630,7 @@ Partial Public Class NewRCurve3Pt
 
                         NOX = txtSelad.Text
                         HX111 = (C11N * ((NOX) ^ 3) / CDbl(txtSelad.Text) * CDbl(txtSelac.Text)) - (C11N * (NOX - CDbl(txtSelcd.Text)) ^ 3)
-                        Chart1.Series("Versine").Points.AddXY(NOX, HX111.ToString("0.00"))
+                        If HX111 <> HX11 Then Chart1.Series("Versine").Points.AddXY(NOX, HX111.ToString("0.00"))
 
                     End If
 
@@ -2989,7 +2989,7 @@ Partial Public Class NewRCurve3Pt
 
                                 DST2Z = txtSelad.Text
                                 HZZ00 = C21N * (DST2Z - CDbl(txtSelcd.Text)) ^ 3 - C21N * DST2Z ^ 3 / CDbl(txtSelad.Text) * CDbl(txtSelac.Text)
-                                Chart3.Series("Versine").Points.AddXY(DST2Z, HZZ00.ToString("0.00"))
+                                If HZZ00 <> DST1R1 Then Chart3.Series("Versine").Points.AddXY(DST2Z, HZZ00.ToString("0.00"))
 
                             End If
 
