@@ -18,6 +18,7 @@ Partial Public Class NewRCurve3Pt
             ' messages, so a running timer would enter this handler again.
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
 
                 btnExlFile.Text = "Please Wait......"
@@ -39,6 +40,7 @@ Partial Public Class NewRCurve3Pt
                     oBook = oExcel.Workbooks.Add(oMissing)
                     'Add table headers going cell by cell.
                     oSheet = oBook.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         Dim varVdist As Decimal = cbtxtVdist.Text
@@ -237,8 +239,8 @@ Partial Public Class NewRCurve3Pt
                         Console.ReadLine()
                     Catch ex As Exception
                         ' A failed conversion or division ends only this column pair. The next Try
-                        ' still runs, and the workbook is still saved with whatever rows were
-                        ' written.
+                        ' still runs, but no workbook is saved.
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     Try
@@ -345,6 +347,7 @@ Partial Public Class NewRCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     Try
@@ -525,6 +528,7 @@ Partial Public Class NewRCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     Try
@@ -635,20 +639,25 @@ Partial Public Class NewRCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
                     ' Every column is centred after all rows are written.
                     oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
 
-                    oSheet.SaveAs(SaveFileDialog2.FileName)
-                    ' The workbook is closed before the application that owns it quits, and the
-                    ' references are released afterwards.
-                    oBook.Close()
-                    oExcel.Quit()
-                    releaseObject(oExcel)
-                    releaseObject(oBook)
-                    releaseObject(oSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        oSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        ' The workbook is closed before the application that owns it quits, and the
+                        ' references are released afterwards.
+                        oBook.Close(False)
+                        oExcel.Quit()
+                        releaseObject(oExcel)
+                        releaseObject(oBook)
+                        releaseObject(oSheet)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' Disabling the button keeps the export from being started again from this
@@ -656,12 +665,15 @@ Partial Public Class NewRCurve3Pt
                     btnExlFile.Enabled = False
 
 
+                Else
+                    btnExlFile.Text = exportText
                 End If
 
 
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 ' This catches failures outside the four column sections, such as starting Excel
-                ' or saving. A failure inside a section shows that section's own message instead.
+                ' or saving, and a failed section after that section's own message.
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
