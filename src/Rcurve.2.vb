@@ -8,7 +8,7 @@ Partial Public Class Rcurve
     ''' Builds the reverse-curve report in four sections (ST1, CT1, O, CT2), shows it in
     ''' TextBox1, then recomputes the same four sections as points on Chart1 to Chart4. A Return
     ''' inside the first Try exits before the report file is touched. An exception caught there
-    ''' does not stop the method, so the sections still run on whatever the text boxes hold.
+    ''' also returns before the report file is touched.
     ''' </summary>
     Private Sub btnAddVal_Click(sender As Object, e As EventArgs) Handles btnAddVal.Click
         Dim CurveFiww As StreamWriter
@@ -102,9 +102,11 @@ Partial Public Class Rcurve
             '*****************TRANSITION CHECKING WITH MACHNICAL VALUE IN NEW CURVE
             If CDec(txtTran11.Text) < 25 Or CDec(txtTran11.Text) > 200 Then
                 MessageBox.Show("Value of Transition 11 Should be Between 25 to 200", "Error")
+                Return
             End If
             If CDec(txtTran12.Text) < 25 Or CDec(txtTran12.Text) > 200 Then
                 MessageBox.Show("Value of Transition 12 Should be Between 25 to 200", "Error")
+                Return
             End If
 
             If txtRadias2.Text = "" Then
@@ -117,9 +119,11 @@ Partial Public Class Rcurve
             '*****************TRANSITION CHECKING WITH MACHNICAL VALUE IN NEW CURVE
             If CDec(txtTran21.Text) < 25 Or CDec(txtTran21.Text) > 150 Then
                 MessageBox.Show("Value of Transition 21 Should be Between 25 to 150", "Error")
+                Return
             End If
             If CDec(txtTran22.Text) < 25 Or CDec(txtTran22.Text) > 150 Then
                 MessageBox.Show("Value of Transition 22 Should be Between 25 to 150", "Error")
+                Return
             End If
 
 
@@ -169,10 +173,12 @@ Partial Public Class Rcurve
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Return
         Catch ex As Exception
             ' Every other failure here, including any field that will not convert to Decimal,
             ' gets this one message.
             MessageBox.Show("Please Enter Transition Values", "Error")
+            Return
         End Try
 
 
@@ -255,9 +261,10 @@ Partial Public Class Rcurve
                 Transval = txtKval11.Text * StartReference ^ 3 / txtSelbd.Text * txtSelbc.Text - txtKval11.Text * (StartReference - txtSelcd.Text) ^ 3
                 CurveFiww.WriteLine("value of Hx1 {0}", vbTab & StartReference & vbTab & vbTab & Transval.ToString("0.00"))
                 StartReference = StartReference + cbtxtVdist.Text
-                ' When the next step would pass BD, one extra row is written at exactly BD, so
-                ' the table always has a value at the full chord length.
-                If StartReference > txtSelbd.Text Then
+                ' When the next step would pass BD and the last row fell short of BD, one extra
+                ' row is written at exactly BD, so the table always has a value at the full
+                ' chord length.
+                If StartReference > txtSelbd.Text And StartReference - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     SV1 = txtSelbd.Text
                     SV11 = txtKval11.Text * SV1 ^ 3 / txtSelbd.Text * txtSelbc.Text - txtKval11.Text * (SV1 - txtSelcd.Text) ^ 3
                     CurveFiww.WriteLine("value of Hp1 {0}", vbTab & SV1 & vbTab & vbTab & SV11.ToString("0.00"))
@@ -540,7 +547,7 @@ Partial Public Class Rcurve
                             CurveFiww.WriteLine("value of Hoo' {0}", vbTab & StartReference2 & vbTab & vbTab & TTSS22223.ToString("0.00"))
                             StartReference2 = StartReference2 + cbtxtVdist.Text
                             TransCount12 = TransCount12 + cbtxtVdist.Text
-                            If StartReference2 > txtSelbd.Text Then
+                            If StartReference2 > txtSelbd.Text And StartReference2 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                                 SV21 = txtSelbd.Text
                                 ' The sign is built into this formula, the negative of the
                                 ' section 1 expression, so this row is written without the
@@ -759,7 +766,7 @@ Partial Public Class Rcurve
                 Transval = txtKval11.Text * StartReference ^ 3 / txtSelbd.Text * txtSelbc.Text - txtKval11.Text * (StartReference - txtSelcd.Text) ^ 3
                 Chart1.Series("Versine").Points.AddXY(StartReference, Transval.ToString("0.00"))
                 StartReference = StartReference + cbtxtVdist.Text
-                If StartReference > txtSelbd.Text Then
+                If StartReference > txtSelbd.Text And StartReference - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                     SV1 = txtSelbd.Text
                     SV11 = txtKval11.Text * SV1 ^ 3 / txtSelbd.Text * txtSelbc.Text - txtKval11.Text * (SV1 - txtSelcd.Text) ^ 3
                     Chart1.Series("Versine").Points.AddXY(SV1, SV11.ToString("0.00"))
@@ -1005,7 +1012,7 @@ Partial Public Class Rcurve
                             Chart3.Series("Versine").Points.AddXY(StartReference2, TTSS22223.ToString("0.00"))
                             StartReference2 = StartReference2 + cbtxtVdist.Text
                             TransCount12 = TransCount12 + cbtxtVdist.Text
-                            If StartReference2 > txtSelbd.Text Then
+                            If StartReference2 > txtSelbd.Text And StartReference2 - CDec(cbtxtVdist.Text) < CDec(txtSelbd.Text) Then
                                 SV21 = txtSelbd.Text
                                 SV211 = txtKval21.Text * (SV21 - txtSelcd.Text) ^ 3 - txtKval21.Text * SV21 ^ 3 / txtSelbd.Text * txtSelbc.Text
                                 Chart3.Series("Versine").Points.AddXY(SV21, SV211.ToString("0.00"))
