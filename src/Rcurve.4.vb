@@ -12,6 +12,7 @@ Partial Public Class Rcurve
         ' The whole workbook is built inside the one tick that brings the bar to Maximum. Earlier
         ' ticks only advance the bar.
         If (LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum) Then
+            Timer1.Stop()
             ' This Excel instance stays hidden until every block has run and Visible is set at the
             ' end.
             Dim app = New Excel.Application()
@@ -110,9 +111,9 @@ Partial Public Class Rcurve
 
                     app.ActiveCell.Offset(1, 0).Activate()
                     i = CDec(CDbl(i) + CDbl(cbtxtVdist.Text))
-                    ' When a step overshoots bd, one extra row is written at exactly bd so this
-                    ' segment always ends on bd. The overshot i then ends the loop.
-                    If (CDbl(i) > CDbl(txtSelbd.Text)) Then
+                    ' When a step from below bd overshoots it, one extra row is written at exactly
+                    ' bd so this segment always ends on bd. The overshot i then ends the loop.
+                    If (CDbl(i) > CDbl(txtSelbd.Text) And i - increment < bd) Then
                         g = CDec(txtSelbd.Text)
 
                         k = CDbl(txtKval11.Text) * Math.Pow(CDbl(g), 3) / CDbl(txtSelbd.Text) * CDbl(txtSelbc.Text) - CDbl(txtKval11.Text) * Math.Pow(CDbl(g) - CDbl(txtSelcd.Text), 3)
@@ -385,7 +386,7 @@ Partial Public Class Rcurve
                             app.ActiveCell.Offset(1, 0).Activate()
                             s = CDec(CDbl(s) + CDbl(cbtxtVdist.Text))
                             q = CDec(CDbl(q) + CDbl(cbtxtVdist.Text))
-                            If (CDbl(s) > CDbl(txtSelbd.Text)) Then
+                            If (CDbl(s) > CDbl(txtSelbd.Text) And s - increment < bd) Then
                                 g2 = CDec(txtSelbd.Text)
                                 ' At the bd row this formula is the negative of w2's segment
                                 ' formula evaluated at bd.
@@ -549,9 +550,6 @@ Partial Public Class Rcurve
             End Try
 
 
-            ' Increment never pushes the bar past Maximum, so the check above would stay true.
-            ' Stopping the timer keeps later ticks from building another workbook.
-            Timer1.Stop()
             LoadingFormm.Hide()
             app.Visible = True
         End If
