@@ -6,7 +6,7 @@ Partial Public Class RevCurve4pt
     ''' lengths. It then writes a versine table for seven stretches of the reverse curve to a
     ''' text file and shows that file in TextBox1. Each table section runs in its own Try, so an
     ''' error in one section shows a message and the later sections still run. An error caught
-    ''' in the first block does not end the method either.
+    ''' in the first block shows a message and ends the method.
     ''' </summary>
     Private Sub btnAddVal_Click(sender As Object, e As EventArgs) Handles btnAddVal.Click
 
@@ -230,8 +230,10 @@ Partial Public Class RevCurve4pt
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             MessageBox.Show("Pl enter numbers greater than 1", "Error")
             Console.WriteLine("An Error occured")
+            Exit Sub
         Catch ex As Exception
             MessageBox.Show("Please Enter Transition Values", "Error")
+            Exit Sub
         End Try
 
         Dim sw As System.IO.StreamWriter
