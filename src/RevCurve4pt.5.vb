@@ -19,9 +19,12 @@ Partial Public Class RevCurve4pt
             ' export.
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExl1.Text
+            Dim xlapp As Excel.Application = Nothing
             Try
-                ' Set before the dialog so the label shows while Excel works. It is replaced only
-                ' after a successful save.
+                ' Set before the dialog so the label shows while Excel works. It is replaced
+                ' after a successful save and restored when the dialog is cancelled or the
+                ' export fails.
                 btnExl1.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
 
@@ -29,12 +32,11 @@ Partial Public Class RevCurve4pt
                 If SaveFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' for Left TL to TC1 to TS1
                     Dim misValue As Object = System.Reflection.Missing.Value
-                    Dim xlapp As Excel.Application
                     Dim xlWb As Excel.Workbook
                     Dim xlWs As Excel.Worksheet
 
-                    ' A new Excel instance is started for each export. It is closed by Quit only
-                    ' at the end of the successful path.
+                    ' A new Excel instance is started for each export. It is closed by Quit at
+                    ' the end of the successful path, or in the outer Catch on failure.
                     xlapp = New Excel.Application
                     xlWb = xlapp.Workbooks.Add(misValue)
                     ' Looked up by name. If the new workbook has no sheet called sheet1, this
@@ -42,9 +44,8 @@ Partial Public Class RevCurve4pt
                     xlWs = xlWb.Sheets("sheet1")
 
                     ' Each of the five calculation blocks has its own Try. A failure in one, such
-                    ' as text that CDec or CDbl cannot convert, shows a message and leaves its
-                    ' columns partly filled. Later blocks still run and the workbook is still
-                    ' saved.
+                    ' as text that CDec or CDbl cannot convert, shows a message and is passed on
+                    ' to the outer Catch, so no workbook with missing columns is saved.
                     Try
                         ' intialization Left curve
                         Dim vdist, txadist, tybcdist, tybddist, inner_radius As Decimal
@@ -319,8 +320,9 @@ Partial Public Class RevCurve4pt
                         Console.ReadLine()
                     Catch ex As Exception
                         ' Any failure in this block, including the header rows, ends here, and the
-                        ' export continues with the next block.
+                        ' export ends in the outer Catch without saving.
                         MessageBox.Show("An unknown errorr occured", "Error")
+                        Throw
 
                     End Try
                     ' for right curve starts
@@ -417,6 +419,7 @@ Partial Public Class RevCurve4pt
                         Console.ReadLine()
                     Catch ex As Exception
                         MessageBox.Show("An unknown errorr occured", "Error")
+                        Throw
                     End Try
                     ' combined offset of both curves at O
                     Try
@@ -509,6 +512,7 @@ Partial Public Class RevCurve4pt
                         Console.ReadLine()
                     Catch ex As Exception
                         MessageBox.Show("An unknown errorr occured", "Error")
+                        Throw
                     End Try
                     ' Columns M–N hold the mirrored R2/L21 offset, calculated as in columns D–E
                     ' with R2 and L21 in place of R1 and L11.
@@ -589,6 +593,7 @@ Partial Public Class RevCurve4pt
                         Console.ReadLine()
                     Catch ex As Exception
                         MessageBox.Show("An unknown errorr occured", "Error")
+                        Throw
                     End Try
                     ' Columns P–Q hold the forward R2/L22 offset, as in columns A–B. Columns S–T
                     ' hold the mirrored R2/L22 offset, as in columns D–E.
@@ -732,6 +737,7 @@ Partial Public Class RevCurve4pt
                         Console.ReadLine()
                     Catch ex As Exception
                         MessageBox.Show("An unknown errorr occured", "Error")
+                        Throw
                     End Try
 
                     ' Cells were written through xlapp's active sheet, not through xlWs. Sheet1
@@ -743,6 +749,7 @@ Partial Public Class RevCurve4pt
                     xlWb.Close()
                     xlapp.Quit()
                     releaseObject(xlapp)
+                    xlapp = Nothing
                     releaseObject(xlWb)
                     releaseObject(xlWs)
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
@@ -751,10 +758,18 @@ Partial Public Class RevCurve4pt
                     ' Disabled after a successful export so the same form cannot export twice. A
                     ' cancelled dialog or a failure never reaches this line.
                     btnExl1.Enabled = False
+                Else
+                    btnExl1.Text = exportText
                 End If
             Catch ex As Exception
-                ' Reached by failures outside the five calculation blocks: starting Excel, the
-                ' sheet1 lookup, the alignment, SaveAs or Close.
+                btnExl1.Text = exportText
+                If xlapp IsNot Nothing Then
+                    xlapp.DisplayAlerts = False
+                    xlapp.Quit()
+                    releaseObject(xlapp)
+                End If
+                ' Reached by a failed calculation block, and by failures outside the blocks:
+                ' starting Excel, the sheet1 lookup, the alignment, SaveAs or Close.
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 

@@ -24,6 +24,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Workbooks As Workbooks
         Public Property Visible As Boolean
+        Public Property DisplayAlerts As Boolean
 
         ''' <summary>The workbook made by the last Workbooks.Add, until it is closed.</summary>
         Friend Property ActiveWorkbook As Workbook
