@@ -16,6 +16,7 @@ Partial Public Class NewCCurve3Pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -27,6 +28,7 @@ Partial Public Class NewCCurve3Pt
                     Dim oSheet As Excel.Worksheet
                     oBooks = oExcel.Workbooks.Add(oMissing)
                     oSheet = oBooks.Sheets("sheet1")
+                    Dim filled As Boolean = True
                     '--------------------distance vs value in SC1 to SC2 Calculation--------------------------
                     Try
                         Dim vd As Decimal = cbtxtVdist.Text
@@ -105,6 +107,7 @@ Partial Public Class NewCCurve3Pt
                             End If
                         End While
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -152,7 +155,7 @@ Partial Public Class NewCCurve3Pt
                                 ' The report's OO' table compares positions, not values: the
                                 ' closing row is left out only when the last row stood at BD.
                                 ' With R1 = R2 every OO' value is H, so a value test would drop it.
-                                If (order11 = dv1 - cbtxtVdist.Text) Then
+                                If (order11 = dv1 - CDec(cbtxtVdist.Text)) Then
                                     Exit While
                                 Else
                                     oExcel.ActiveCell.Range("D2", "E2").Value = {order11, result.ToString("0.00")}
@@ -161,6 +164,7 @@ Partial Public Class NewCCurve3Pt
                             End If
                         End While
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -206,23 +210,31 @@ Partial Public Class NewCCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     oSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
-                    oSheet.SaveAs(SaveFileDialog2.FileName)
-                    oBooks.Close()
-                    oExcel.Quit()
-                    releaseObject(oExcel)
-                    releaseObject(oBooks)
-                    releaseObject(oSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        oSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        oBooks.Close(False)
+                        oExcel.Quit()
+                        releaseObject(oExcel)
+                        releaseObject(oBooks)
+                        releaseObject(oSheet)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     btnExlFile.Enabled = False
 
 
+                Else
+                    btnExlFile.Text = exportText
                 End If
 
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
@@ -237,6 +249,7 @@ Partial Public Class NewCCurve3Pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer2.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -248,6 +261,7 @@ Partial Public Class NewCCurve3Pt
                     Dim oSheet As Excel.Worksheet
                     oBooks = oExcel.Workbooks.Add(oMissing)
                     oSheet = oBooks.Sheets("sheet1")
+                    Dim filled As Boolean = True
                     '--------------------distance vs value in  SC1 to SC2 cysyt Calculation--------------------------
                     Try
                         ' Text converts to Decimal implicitly. Non-numeric or empty text throws
@@ -339,7 +353,8 @@ Partial Public Class NewCCurve3Pt
                         End While
                     Catch ex As Exception
                         ' Each section has its own catch. A bad entry or a failure in one table
-                        ' leaves the other tables written, and the workbook is still saved.
+                        ' leaves the other tables written, but no workbook is saved.
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -388,7 +403,7 @@ Partial Public Class NewCCurve3Pt
                                 ' holds only the R2 part.
                                 order12 = ((((500 / radias1) * (txtSelad.Text - order11) ^ 2)) * (txtSelcd.Text / txtSelad.Text))
                                 result = rad2 + order12
-                                If (order11 = dv1 - cbtxtVdist.Text) Then
+                                If (order11 = dv1 - CDec(cbtxtVdist.Text)) Then
                                     Exit While
                                 Else
                                     oExcel.ActiveCell.Range("D2", "E2").Value = {order11, result.ToString("0.00")}
@@ -397,6 +412,7 @@ Partial Public Class NewCCurve3Pt
                             End If
                         End While
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -443,26 +459,34 @@ Partial Public Class NewCCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
                     oSheet.Columns.HorizontalAlignment = Excel.Constants.xlCenter
-                    oSheet.SaveAs(SaveFileDialog2.FileName)
-                    oBooks.Close()
-                    oExcel.Quit()
-                    releaseObject(oExcel)
-                    releaseObject(oBooks)
-                    releaseObject(oSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        oSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        oBooks.Close(False)
+                        oExcel.Quit()
+                        releaseObject(oExcel)
+                        releaseObject(oBooks)
+                        releaseObject(oSheet)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' After a successful export the button stays disabled.
                     btnExlFile.Enabled = False
 
 
+                Else
+                    btnExlFile.Text = exportText
                 End If
 
             Catch ex As Exception
-                ' Only failures outside the three table sections reach this message, such as
-                ' starting Excel, finding "sheet1" or saving.
+                btnExlFile.Text = exportText
+                ' A failed table section reaches this message, and so do failures outside the
+                ' sections, such as starting Excel, finding "sheet1" or saving.
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
