@@ -10,7 +10,7 @@ Partial Public Class NewRCurve3Pt
     ''' <summary>
     ''' Drives the loading form and, once the bar fills, builds the workbook: title and heading rows
     ''' 1 to 4, then four offset tables. Each table has its own Try, so a failure in one leaves the
-    ''' others and the file is still saved.
+    ''' others, but no file is saved.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         LoadingFormm.Show()
@@ -22,6 +22,7 @@ Partial Public Class NewRCurve3Pt
             ' dispatching timer messages and a further tick would start a second export.
             Timer2.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
 
@@ -37,6 +38,7 @@ Partial Public Class NewRCurve3Pt
                     xlapps = New Excel.Application
                     xlworkbooks = xlapps.Workbooks.Add(misValue)
                     xlworksheets = xlworkbooks.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         Dim Vd As Decimal
@@ -78,7 +80,8 @@ Partial Public Class NewRCurve3Pt
                         ' The text boxes are multiplied as strings, so VB converts them to Double.
                         ' An empty or non-numeric box throws here. A zero radius or transition
                         ' gives Infinity, which fails the conversion to Decimal. Either way this
-                        ' section's Catch shows the error and the next section still runs.
+                        ' section's Catch shows the error, the next section still runs, and no
+                        ' workbook is saved.
                         cc1 = 167 / (txtRadias1.Text * txtTran11.Text)
                         Dim cc2 As Decimal
                         cc2 = 167 / (txtRadias1.Text * txtTran12.Text)
@@ -275,6 +278,7 @@ Partial Public Class NewRCurve3Pt
 
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -436,6 +440,7 @@ Partial Public Class NewRCurve3Pt
 
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
 
@@ -602,6 +607,7 @@ Partial Public Class NewRCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
 
                     End Try
@@ -762,31 +768,39 @@ Partial Public Class NewRCurve3Pt
                         End While
                         Console.ReadLine()
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
 
                     End Try
 
                     ' Centring is applied to every column once, after all four tables are written.
                     xlworksheets.Columns.HorizontalAlignment = Excel.Constants.xlCenter
-                    xlworksheets.SaveAs(SaveFileDialog2.FileName)
-                    ' The workbook is closed and Excel quit before the references are passed to
-                    ' releaseObject.
-                    xlworkbooks.Close()
-                    xlapps.Quit()
-                    releaseObject(xlapps)
-                    releaseObject(xlworkbooks)
-                    releaseObject(xlworksheets)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        xlworksheets.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        ' The workbook is closed and Excel quit before the references are passed to
+                        ' releaseObject.
+                        xlworkbooks.Close(False)
+                        xlapps.Quit()
+                        releaseObject(xlapps)
+                        releaseObject(xlworkbooks)
+                        releaseObject(xlworksheets)
+                    End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     ' The button is disabled only after a successful save. A cancelled dialog or a
                     ' failure caught by the outer Catch leaves it enabled.
                     btnExlFile.Enabled = False
 
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
-                ' Failures inside the four table sections are caught there. Only errors from
-                ' starting Excel, adding the workbook, centring, saving, closing or quitting reach
-                ' this handler.
+                btnExlFile.Text = exportText
+                ' Errors from starting Excel, adding the workbook, centring, saving, closing or
+                ' quitting reach this handler, and so does a failed table section, after its own
+                ' message.
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End Try
