@@ -281,6 +281,7 @@ Public Class CwithTr4pt
         If LoadingFormm.ProgressBar1.Value = LoadingFormm.ProgressBar1.Maximum Then
             Timer1.Stop()
             LoadingFormm.Hide()
+            Dim exportText As String = btnExlFile.Text
             Try
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
@@ -292,6 +293,7 @@ Public Class CwithTr4pt
                     Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
                     oBooks = oExcel.Workbooks.Add(oMissing)
                     oSheet = oBooks.Sheets("sheet1")
+                    Dim filled As Boolean = True
 
                     Try
                         ' Row 1 holds the title, row 2 the inputs and row 4 the headings. Columns
@@ -329,20 +331,28 @@ Public Class CwithTr4pt
                             oExcel.ActiveCell.Offset(1, 0).Activate()
                         Next
                     Catch ex As Exception
+                        filled = False
                         MessageBox.Show("An unknown errorr occured", "Error")
                     End Try
-                    oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
-                    oSheet.SaveAs(SaveFileDialog2.FileName)
-                    oBooks.Close()
-                    oExcel.Quit()
-                    releaseObject(oExcel)
-                    releaseObject(oBooks)
-                    releaseObject(oSheet)
+                    Try
+                        If Not filled Then Throw New InvalidOperationException()
+                        oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
+                        oSheet.SaveAs(SaveFileDialog2.FileName)
+                    Finally
+                        oBooks.Close(False)
+                        oExcel.Quit()
+                        releaseObject(oExcel)
+                        releaseObject(oBooks)
+                        releaseObject(oSheet)
+                    End Try
                     MsgBox("Successfully saved " + vbCrLf + "File is saved at :" + SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")
                     btnExlFile.Text = "Exported to Excel"
                     btnExlFile.Enabled = False
+                Else
+                    btnExlFile.Text = exportText
                 End If
             Catch ex As Exception
+                btnExlFile.Text = exportText
                 MessageBox.Show("Faled to save!!!", "Error Message", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
