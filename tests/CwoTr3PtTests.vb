@@ -57,6 +57,26 @@ Public Class CwoTr3PtTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The export reads the radius box again. Cleared after Calculate, it fails both tables: each
+    ''' says so, no workbook is saved, and the button gets its text back for another try.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportWithTheRadiusClearedSavesNothing()
+        Using form = Calculated(0, "500", 0)
+            Dim text = form.btnExlFile.Text
+            form.txtRadias.Text = ""
+            form.SaveFileDialog2.FileName = FreshFile("export.xlsx")
+            Dim shown = Answering(Sub()
+                                      form.btnExlFile.PerformClick()
+                                      PumpUntil(Function() Not form.Timer1.Enabled AndAlso form.btnExlFile.Text = text)
+                                  End Sub)
+            Assert.Equal({"Errrr: An unknown errrrr occured", "Error: An unknown errorr occured", "Error Message: Faled to save!!!"}, shown)
+            Assert.False(File.Exists(form.SaveFileDialog2.FileName))
+            Assert.True(form.btnExlFile.Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MenuButtonsOpenTheThreePointForms()
         Dim menu = App.MainForm3Pt

@@ -1,9 +1,9 @@
 Public Class NewCCurve3PtTests
 
-    ''' <summary>CSM (AB 5.00, BC 6.05, CD 11.20) calculated for the chord points, radii and interval.</summary>
-    Private Shared Function Calculated(form As NewCCurve3Pt, chord As String, radias1 As String, radias2 As String, interval As String) As NewCCurve3Pt
+    ''' <summary>CSM (AB 5.00, BC 6.05, CD 11.20), or the machine given, calculated for the chord points, radii and interval.</summary>
+    Private Shared Function Calculated(form As NewCCurve3Pt, chord As String, radias1 As String, radias2 As String, interval As String, Optional machine As Integer = 0) As NewCCurve3Pt
         form.Show()
-        form.cbTes1.SelectedIndex = 0
+        form.cbTes1.SelectedIndex = machine
         form.cbtxtVdist.SelectedItem = interval
         form.cbChodSel.SelectedItem = chord
         form.txtRadias1.Text = radias1
@@ -81,6 +81,24 @@ Public Class NewCCurve3PtTests
             Calculated(form, "B,C,D", "500", "500", "5.00")
             form.cbChodSel.SelectedIndex = -1
             Assert.Equal({"Error: Please Select Chord Points"}, Answering(Sub() form.btnExlFile.PerformClick()))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' UNIMAT's BD 18.40 is 16 steps of 1.15 m, so the last step lands on BD: each table has its
+    ''' row at BD once, and each chart plots its table's rows.
+    ''' </summary>
+    <Fact>
+    Public Sub EndRowOnTheStepsIsWrittenOnce()
+        Using form = Calculated(New NewCCurve3Pt(), "B,C,D", "500", "800", "1.15", 2)
+            Dim charts = {form.Chart1, form.Chart2, form.Chart3}
+            Dim labels = {"X1", "OO'", "W2"}
+            For i = 0 To 2
+                Dim table = Rows(form.TextBox1.Text, labels(i))
+                Assert.Equal(18.4D, CDec(table.Last().Split(" "c)(0)))
+                Assert.Equal(table.Count, table.Select(Function(r) CDec(r.Split(" "c)(0))).Distinct().Count())
+                Assert.Equal(Numbers(table), Plotted(charts(i)))
+            Next
         End Using
     End Sub
 End Class

@@ -68,4 +68,18 @@ Public Class NewCwTr3PtTests
             Assert.Contains(back, Numbers(Pairs(sheet, 3)))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' At a 1.75 m interval CSM's L1 + BD = 47.25 and L2 + BD = 57.75 (L2 40.5) fall on the steps:
+    ''' the front table and chart still end on H there, and the back ones on 0.
+    ''' </summary>
+    <Fact>
+    Public Sub CurveEndsOnTheIntervalGridKeepTheirEndValues()
+        Using form = Calculated(0, "500", "30", "40.5", 0, "1.75")
+            Assert.Equal("47.25 67.76", Table(form.TextBox1.Text, 1).Last())
+            Assert.Equal("57.75 0.00", Table(form.TextBox1.Text, 2).Last())
+            Assert.Equal(Numbers(Table(form.TextBox1.Text, 1)), Plotted(form.Chart1))
+            Assert.Equal(Numbers(Table(form.TextBox1.Text, 2)), Plotted(form.Chart2))
+        End Using
+    End Sub
 End Class
