@@ -1,4 +1,0 @@
-Partial Class NewCCurve3Pt
-    Inherits System.Windows.Forms.Form
-
-End Class
