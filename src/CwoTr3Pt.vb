@@ -576,13 +576,13 @@ Public Class CwoTr3Pt
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
                 If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
-                    Dim xlsheet As Excel.Application
+                    Dim xlApp As Excel.Application
                     Dim xlbook As Excel.Workbook
                     Dim ssheet As Excel.Worksheet
                     ' Declare variables
                     Dim placeav As Object = System.Reflection.Missing.Value
-                    xlsheet = New Excel.Application()
-                    xlbook = xlsheet.Workbooks.Add(placeav)
+                    xlApp = New Excel.Application()
+                    xlbook = xlApp.Workbooks.Add(placeav)
                     ssheet = xlbook.Sheets("sheet1")
                     Dim filled As Boolean = True
 
@@ -602,46 +602,46 @@ Public Class CwoTr3Pt
                         Dim s1 As String = txtSelmc.Text
                         Dim s2 As String = cbChodSel.Text
                         ' Select the cell A1
-                        xlsheet.Range("A1").Activate()
+                        xlApp.Range("A1").Activate()
                         'cell address for offset
-                        xlsheet.Range("A1:E1").Merge()
-                        xlsheet.ActiveCell.FormulaR1C1 = ("CURVE WITHOUT TRANSITION")
-                        xlsheet.Range("A2").Activate()
-                        xlsheet.Range("A2:F2").Merge()
-                        xlsheet.ActiveCell.FormulaR1C1 = "SELECTED MACHINE =" & vbTab & s1 & vbTab & ", RADIUS(m) =" & vbTab & r2 & vbTab & ", SELECTED CHORD PTS.=" & vbTab & s2
-                        xlsheet.Range("A3").Activate()
-                        xlsheet.Range("A3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Dist.from SC(M)"
-                        xlsheet.Range("B3").Activate()
-                        xlsheet.Range("B3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Value(mm)in X"
-                        xlsheet.Range("C3").ColumnWidth = 5
+                        xlApp.Range("A1:E1").Merge()
+                        xlApp.ActiveCell.FormulaR1C1 = ("CURVE WITHOUT TRANSITION")
+                        xlApp.Range("A2").Activate()
+                        xlApp.Range("A2:F2").Merge()
+                        xlApp.ActiveCell.FormulaR1C1 = "SELECTED MACHINE =" & vbTab & s1 & vbTab & ", RADIUS(m) =" & vbTab & r2 & vbTab & ", SELECTED CHORD PTS.=" & vbTab & s2
+                        xlApp.Range("A3").Activate()
+                        xlApp.Range("A3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Dist.from SC(M)"
+                        xlApp.Range("B3").Activate()
+                        xlApp.Range("B3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Value(mm)in X"
+                        xlApp.Range("C3").ColumnWidth = 5
                         'Adding column with no entries
-                        xlsheet.Range("D3").Activate()
-                        xlsheet.Range("D3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Dist.from CS(M)"
-                        xlsheet.Range("E3").Activate()
-                        xlsheet.Range("E3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Value(mm)in W"
-                        xlsheet.Range("B3").Activate()
+                        xlApp.Range("D3").Activate()
+                        xlApp.Range("D3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Dist.from CS(M)"
+                        xlApp.Range("E3").Activate()
+                        xlApp.Range("E3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Value(mm)in W"
+                        xlApp.Range("B3").Activate()
 
 
                         'calculation of versine X values and adding in excel file
-                        xlsheet.Range("A3").Activate()
+                        xlApp.Range("A3").Activate()
                         Dim pt2 As Decimal
                         Do While df <= txtSelcd.Text
                             vx = ((500 / r2) * txtSelbc.Text / txtSelbd.Text * (df ^ 2))
                             ' ActiveCell.Range is relative to the active cell, so "A2","B2" is the
                             ' row just below it. With A3 active, the first X pair lands in A4:B4,
                             ' and Offset moves down one row per value.
-                            xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                         Loop
                         Do While df > txtSelcd.Text And df <= txtSelbd.Text
                             vx = ((500 / r2) * txtSelbc.Text / txtSelbd.Text * (df ^ 2)) - ((500 / r2) * ((df - txtSelcd.Text) ^ 2))
-                            xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                             If df > txtSelbd.Text Then
                                 dfi = txtSelbd.Text
@@ -649,8 +649,8 @@ Public Class CwoTr3Pt
                                 If pt2 = vx Then
                                     Exit Do
                                 Else
-                                    xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {dfi, pt2.ToString("0.00")}
-                                    xlsheet.ActiveCell.Offset(1, 0).Activate()
+                                    xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {dfi, pt2.ToString("0.00")}
+                                    xlApp.ActiveCell.Offset(1, 0).Activate()
                                 End If
                             End If
                         Loop
@@ -671,23 +671,23 @@ Public Class CwoTr3Pt
                         Dim dfi As Decimal = 0.00
                         Dim vx As Decimal = 0.00
                         Dim r2 As Decimal = CDec(txtRadias.Text)
-                        xlsheet.Range("B3").Activate()
+                        xlApp.Range("B3").Activate()
                         ' With C3 active, the relative "B2" and "C2" address D4 and E4, under the
                         ' "Dist.from CS" and "Value(mm)in W" headers.
-                        xlsheet.Range("C3").Activate()
+                        xlApp.Range("C3").Activate()
                         Dim p As Decimal
                         Do While df <= txtSelcd.Text
                             vx = ((500 / r2) * (txtSelbd.Text - df) ^ 2 * (txtSelcd.Text / txtSelbd.Text)) - ((500 * (txtSelcd.Text - df) ^ 2) / r2)
-                            xlsheet.ActiveCell.Range("B2").Value = df
-                            xlsheet.ActiveCell.Range("C2").Value = vx.ToString("0.00")
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("B2").Value = df
+                            xlApp.ActiveCell.Range("C2").Value = vx.ToString("0.00")
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                         Loop
                         Do While df > txtSelcd.Text And df <= txtSelbd.Text
                             vx = ((500 / r2) * (txtSelbd.Text - df) ^ 2 * (txtSelcd.Text / txtSelbd.Text))
-                            xlsheet.ActiveCell.Range("B2").Value = df
-                            xlsheet.ActiveCell.Range("C2").Value = vx.ToString("0.00")
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("B2").Value = df
+                            xlApp.ActiveCell.Range("C2").Value = vx.ToString("0.00")
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                             If df > txtSelbd.Text Then
                                 dfi = txtSelbd.Text
@@ -696,9 +696,9 @@ Public Class CwoTr3Pt
                                 If p = vx Then
                                     Exit Do
                                 Else
-                                    xlsheet.ActiveCell.Range("B2").Value = dfi
-                                    xlsheet.ActiveCell.Range("C2").Value = p.ToString("0.00")
-                                    xlsheet.ActiveCell.Offset(1, 0).Activate()
+                                    xlApp.ActiveCell.Range("B2").Value = dfi
+                                    xlApp.ActiveCell.Range("C2").Value = p.ToString("0.00")
+                                    xlApp.ActiveCell.Offset(1, 0).Activate()
                                 End If
                             End If
                         Loop
@@ -716,9 +716,9 @@ Public Class CwoTr3Pt
                         ssheet.SaveAs(SaveFileDialog2.FileName)
                     Finally
                         xlbook.Close(False)
-                        xlsheet.Quit()
+                        xlApp.Quit()
                         ' Each COM object is released so the Excel process can exit after Quit.
-                        releaseObject(xlsheet)
+                        releaseObject(xlApp)
                         releaseObject(xlbook)
                         releaseObject(ssheet)
                     End Try
@@ -797,13 +797,13 @@ Public Class CwoTr3Pt
                 btnExlFile.Text = "Please Wait......"
                 SaveFileDialog2.Filter = "Excel Document (*.xlsx)|*.xlsx"
                 If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
-                    Dim xlsheet As Excel.Application
+                    Dim xlApp As Excel.Application
                     Dim xlbook As Excel.Workbook
                     Dim ssheet As Excel.Worksheet
                     ' Declare variables
                     Dim placeav As Object = System.Reflection.Missing.Value
-                    xlsheet = New Excel.Application()
-                    xlbook = xlsheet.Workbooks.Add(placeav)
+                    xlApp = New Excel.Application()
+                    xlbook = xlApp.Workbooks.Add(placeav)
                     ssheet = xlbook.Sheets("sheet1")
                     Dim filled As Boolean = True
 
@@ -821,43 +821,43 @@ Public Class CwoTr3Pt
                         Dim s2 As String = cbChodSel.Text
 
                         ' Select the cell A1
-                        xlsheet.Range("A1").Activate()
+                        xlApp.Range("A1").Activate()
                         'cell address for offset
-                        xlsheet.Range("A1:E1").Merge()
-                        xlsheet.ActiveCell.FormulaR1C1 = ("CURVE WITHOUT TRANSITION")
-                        xlsheet.Range("A2").Activate()
-                        xlsheet.Range("A2:F2").Merge()
-                        xlsheet.ActiveCell.FormulaR1C1 = "SELECTED MACHINE =" & vbTab & s1 & vbTab & ", RADIUS(m) =" & vbTab & r2 & vbTab & ", SELECTED CHORD PTS.=" & vbTab & s2
-                        xlsheet.Range("A3").Activate()
-                        xlsheet.Range("A3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Dist.from SC(M)"
-                        xlsheet.Range("B3").Activate()
-                        xlsheet.Range("B3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Value(mm)in X"
-                        xlsheet.Range("C3").ColumnWidth = 5
+                        xlApp.Range("A1:E1").Merge()
+                        xlApp.ActiveCell.FormulaR1C1 = ("CURVE WITHOUT TRANSITION")
+                        xlApp.Range("A2").Activate()
+                        xlApp.Range("A2:F2").Merge()
+                        xlApp.ActiveCell.FormulaR1C1 = "SELECTED MACHINE =" & vbTab & s1 & vbTab & ", RADIUS(m) =" & vbTab & r2 & vbTab & ", SELECTED CHORD PTS.=" & vbTab & s2
+                        xlApp.Range("A3").Activate()
+                        xlApp.Range("A3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Dist.from SC(M)"
+                        xlApp.Range("B3").Activate()
+                        xlApp.Range("B3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Value(mm)in X"
+                        xlApp.Range("C3").ColumnWidth = 5
                         'Adding column with no entries
-                        xlsheet.Range("D3").Activate()
-                        xlsheet.Range("D3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Dist.from CS(M)"
-                        xlsheet.Range("E3").Activate()
-                        xlsheet.Range("E3").ColumnWidth = 15
-                        xlsheet.ActiveCell.FormulaR1C1 = "Value(mm)in W"
-                        xlsheet.Range("B3").Activate()
+                        xlApp.Range("D3").Activate()
+                        xlApp.Range("D3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Dist.from CS(M)"
+                        xlApp.Range("E3").Activate()
+                        xlApp.Range("E3").ColumnWidth = 15
+                        xlApp.ActiveCell.FormulaR1C1 = "Value(mm)in W"
+                        xlApp.Range("B3").Activate()
 
 
                         'calculation of versine X values and adding in excel file
-                        xlsheet.Range("A3").Activate()
+                        xlApp.Range("A3").Activate()
                         Dim pt2 As Decimal
                         Do While df <= txtSelcd.Text
                             vx = ((500 / r2) * txtSelac.Text / txtSelad.Text * (df ^ 2))
-                            xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                         Loop
                         Do While df > txtSelcd.Text And df <= txtSelad.Text
                             vx = ((500 / r2) * txtSelac.Text / txtSelad.Text * (df ^ 2)) - ((500 / r2) * ((df - txtSelcd.Text) ^ 2))
-                            xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {df, vx.ToString("0.00")}
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                             If df > txtSelad.Text Then
                                 dfi = txtSelad.Text
@@ -865,8 +865,8 @@ Public Class CwoTr3Pt
                                 If pt2 = vx Then
                                     Exit Do
                                 Else
-                                    xlsheet.ActiveCell.Range("A2", "B2").Value = New Object() {dfi, pt2.ToString("0.00")}
-                                    xlsheet.ActiveCell.Offset(1, 0).Activate()
+                                    xlApp.ActiveCell.Range("A2", "B2").Value = New Object() {dfi, pt2.ToString("0.00")}
+                                    xlApp.ActiveCell.Offset(1, 0).Activate()
                                 End If
                             End If
                         Loop
@@ -887,23 +887,23 @@ Public Class CwoTr3Pt
                         Dim dfi As Decimal = 0.00
                         Dim vx As Decimal = 0.00
                         Dim r2 As Decimal = CDec(txtRadias.Text)
-                        xlsheet.Range("B3").Activate()
+                        xlApp.Range("B3").Activate()
                         ' As in the B,C,D export, "B2" and "C2" relative to C3 start the W columns
                         ' at D4 and E4.
-                        xlsheet.Range("C3").Activate()
+                        xlApp.Range("C3").Activate()
                         Dim p As Decimal
                         Do While df <= txtSelcd.Text
                             vx = ((500 / r2) * ((txtSelad.Text - df) ^ 2) * (txtSelcd.Text / txtSelad.Text)) - ((500 * ((txtSelcd.Text - df) ^ 2)) / r2)
-                            xlsheet.ActiveCell.Range("B2").Value = df
-                            xlsheet.ActiveCell.Range("C2").Value = vx.ToString("0.00")
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("B2").Value = df
+                            xlApp.ActiveCell.Range("C2").Value = vx.ToString("0.00")
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                         Loop
                         Do While df > txtSelcd.Text And df <= txtSelad.Text
                             vx = ((500 / r2) * ((txtSelad.Text - df) ^ 2) * (txtSelcd.Text / txtSelad.Text))
-                            xlsheet.ActiveCell.Range("B2").Value = df
-                            xlsheet.ActiveCell.Range("C2").Value = vx.ToString("0.00")
-                            xlsheet.ActiveCell.Offset(1, 0).Activate()
+                            xlApp.ActiveCell.Range("B2").Value = df
+                            xlApp.ActiveCell.Range("C2").Value = vx.ToString("0.00")
+                            xlApp.ActiveCell.Offset(1, 0).Activate()
                             df = df + cbtxtVdist.Text
                             If df > txtSelad.Text Then
                                 dfi = txtSelad.Text
@@ -912,9 +912,9 @@ Public Class CwoTr3Pt
                                 If p = vx Then
                                     Exit Do
                                 Else
-                                    xlsheet.ActiveCell.Range("B2").Value = dfi
-                                    xlsheet.ActiveCell.Range("C2").Value = p.ToString("0.00")
-                                    xlsheet.ActiveCell.Offset(1, 0).Activate()
+                                    xlApp.ActiveCell.Range("B2").Value = dfi
+                                    xlApp.ActiveCell.Range("C2").Value = p.ToString("0.00")
+                                    xlApp.ActiveCell.Offset(1, 0).Activate()
                                 End If
                             End If
                         Loop
@@ -930,8 +930,8 @@ Public Class CwoTr3Pt
                         ssheet.SaveAs(SaveFileDialog2.FileName)
                     Finally
                         xlbook.Close(False)
-                        xlsheet.Quit()
-                        releaseObject(xlsheet)
+                        xlApp.Quit()
+                        releaseObject(xlApp)
                         releaseObject(xlbook)
                         releaseObject(ssheet)
                     End Try
