@@ -289,10 +289,10 @@ Public Class CwithTr4pt
 
                     Dim oMissing As Object = System.Reflection.Missing.Value
                     Dim oExcel As New Microsoft.Office.Interop.Excel.Application
-                    Dim oBooks As Microsoft.Office.Interop.Excel.Workbook
+                    Dim oBook As Microsoft.Office.Interop.Excel.Workbook
                     Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
-                    oBooks = oExcel.Workbooks.Add(oMissing)
-                    oSheet = oBooks.Sheets("sheet1")
+                    oBook = oExcel.Workbooks.Add(oMissing)
+                    oSheet = oBook.Sheets("sheet1")
                     Dim filled As Boolean = True
 
                     Try
@@ -339,10 +339,10 @@ Public Class CwithTr4pt
                         oSheet.Columns.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlCenter
                         oSheet.SaveAs(SaveFileDialog2.FileName)
                     Finally
-                        oBooks.Close(False)
+                        oBook.Close(False)
                         oExcel.Quit()
                         releaseObject(oExcel)
-                        releaseObject(oBooks)
+                        releaseObject(oBook)
                         releaseObject(oSheet)
                     End Try
                     MsgBox("Successfully saved " + vbCrLf + "File is saved at :" + SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")

@@ -481,12 +481,12 @@ Public Class CwoTr4pt
 
                     Dim oMissing As Object = System.Reflection.Missing.Value
                     Dim oExcel As New Microsoft.Office.Interop.Excel.Application
-                    Dim oBooks As Microsoft.Office.Interop.Excel.Workbook
+                    Dim oBook As Microsoft.Office.Interop.Excel.Workbook
                     Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
-                    oBooks = oExcel.Workbooks.Add(oMissing)
+                    oBook = oExcel.Workbooks.Add(oMissing)
                     ' The sheet is looked up by the name sheet1, so that must match the first
                     ' sheet's name in a new workbook.
-                    oSheet = oBooks.Sheets("sheet1")
+                    oSheet = oBook.Sheets("sheet1")
                     Dim filled As Boolean = True
 
                     Try
@@ -725,10 +725,10 @@ Public Class CwoTr4pt
                     Finally
                         ' The workbook is closed and Excel quit before the COM references are
                         ' released.
-                        oBooks.Close(False)
+                        oBook.Close(False)
                         oExcel.Quit()
                         releaseObject(oExcel)
-                        releaseObject(oBooks)
+                        releaseObject(oBook)
                         releaseObject(oSheet)
                     End Try
                     MsgBox("Successfully saved " + vbCrLf + "File is saved at :" + SaveFileDialog2.FileName, MsgBoxStyle.Information, "File Path Location")

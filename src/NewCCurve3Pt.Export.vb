@@ -24,10 +24,10 @@ Partial Public Class NewCCurve3Pt
                 If SaveFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim oMissing As Object = System.Reflection.Missing.Value
                     Dim oExcel As New Excel.Application
-                    Dim oBooks As Excel.Workbook
+                    Dim oBook As Excel.Workbook
                     Dim oSheet As Excel.Worksheet
-                    oBooks = oExcel.Workbooks.Add(oMissing)
-                    oSheet = oBooks.Sheets("sheet1")
+                    oBook = oExcel.Workbooks.Add(oMissing)
+                    oSheet = oBook.Sheets("sheet1")
                     Dim filled As Boolean = True
                     '--------------------distance vs value in SC1 to SC2 Calculation--------------------------
                     Try
@@ -218,10 +218,10 @@ Partial Public Class NewCCurve3Pt
                         If Not filled Then Throw New InvalidOperationException()
                         oSheet.SaveAs(SaveFileDialog2.FileName)
                     Finally
-                        oBooks.Close(False)
+                        oBook.Close(False)
                         oExcel.Quit()
                         releaseObject(oExcel)
-                        releaseObject(oBooks)
+                        releaseObject(oBook)
                         releaseObject(oSheet)
                     End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
@@ -257,10 +257,10 @@ Partial Public Class NewCCurve3Pt
                 If SaveFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim oMissing As Object = System.Reflection.Missing.Value
                     Dim oExcel As New Excel.Application
-                    Dim oBooks As Excel.Workbook
+                    Dim oBook As Excel.Workbook
                     Dim oSheet As Excel.Worksheet
-                    oBooks = oExcel.Workbooks.Add(oMissing)
-                    oSheet = oBooks.Sheets("sheet1")
+                    oBook = oExcel.Workbooks.Add(oMissing)
+                    oSheet = oBook.Sheets("sheet1")
                     Dim filled As Boolean = True
                     '--------------------distance vs value in  SC1 to SC2 cysyt Calculation--------------------------
                     Try
@@ -467,10 +467,10 @@ Partial Public Class NewCCurve3Pt
                         If Not filled Then Throw New InvalidOperationException()
                         oSheet.SaveAs(SaveFileDialog2.FileName)
                     Finally
-                        oBooks.Close(False)
+                        oBook.Close(False)
                         oExcel.Quit()
                         releaseObject(oExcel)
-                        releaseObject(oBooks)
+                        releaseObject(oBook)
                         releaseObject(oSheet)
                     End Try
                     MsgBox("Successfully saved " & vbCrLf & "File is saved at :" & SaveFileDialog2.FileName, vbInformation, "File Path Location")
