@@ -70,14 +70,14 @@ Partial Public Class CompC4pt
                 txtSelac.Text = CStr(ac)
                 txtSelbd.Text = CStr(bd)
             Else
-                If txtNewab.Text Is "" Then
+                If txtNewab.Text = "" Then
                     MessageBox.Show("Please Enter Value of AB of New Machine", "Input Data Missing")
                     Return
-                ElseIf txtNewbc.Text Is "" Then
+                ElseIf txtNewbc.Text = "" Then
                     MessageBox.Show("Please Enter Value of BC of New Machine", "Input Data Missing")
                     Return
 
-                ElseIf txtNewcd.Text Is "" Then
+                ElseIf txtNewcd.Text = "" Then
                     MessageBox.Show("Please Enter Value of CD of New Machine", "Input Data Missing")
                     Return
                 Else

@@ -74,15 +74,15 @@ Public Class CwoTr3Pt
                 txtSelac.Text = ac                 'select "ac" value
                 txtSelbd.Text = bd                'select "bd" value
             Else
-                If txtNewab.Text Is "" Then
+                If txtNewab.Text = "" Then
                     MessageBox.Show("Please enter Value of AB of New Machine", "Error")
                     Exit Sub                                                        ' Reads Input New Value 
                 End If
-                If txtNewbc.Text Is "" Then
+                If txtNewbc.Text = "" Then
                     MessageBox.Show("Please enter Value of BC of New Machine", "Error")   'Reads Input New Value
                     Exit Sub
                 End If
-                If txtNewcd.Text Is "" Then
+                If txtNewcd.Text = "" Then
                     MessageBox.Show("Please enter Value of CD of New Machine", "Error")   ' Reads Input New Value
                     Exit Sub
                 End If

@@ -61,10 +61,10 @@ Public Class Form21
                 txtSelbd.Text = TotalBD
 
             Else
-                If txtNewbc.Text Is "" Then
+                If txtNewbc.Text = "" Then
                     MessageBox.Show("Please enter BC value of New Machine", "Error")
                     Exit Sub
-                ElseIf txtNewcd.Text Is "" Then
+                ElseIf txtNewcd.Text = "" Then
                     MessageBox.Show("Please enter CD value of New Machine", "Error")
                     Exit Sub
                 End If

@@ -70,13 +70,13 @@ Partial Public Class NewCCurve3Pt
                 txtSelac.Text = Selac
                 txtSelbd.Text = Selbd
             Else
-                If txtNewab.Text Is "" Then
+                If txtNewab.Text = "" Then
                     MessageBox.Show("Please enter Value of AB of New Machine", "Error")
                     Return
-                ElseIf txtNewbc.Text Is "" Then
+                ElseIf txtNewbc.Text = "" Then
                     MessageBox.Show("Please enter Value of BC of New Machine", "Error")
                     Return
-                ElseIf txtNewcd.Text Is "" Then
+                ElseIf txtNewcd.Text = "" Then
                     MessageBox.Show("Please enter Value of CD of New Machine", "Error")
                     Return
                 ElseIf ((CDec(txtNewab.Text)) + (CDec(txtNewbc.Text)) + (CDec(txtNewcd.Text))) > 25 Then

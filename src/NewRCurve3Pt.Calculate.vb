@@ -80,17 +80,17 @@ Partial Public Class NewRCurve3Pt
 
             Else
 
-                If txtNewab.Text Is "" Then
+                If txtNewab.Text = "" Then
                     MessageBox.Show("Please enter Value of AB of New Machine", "Error")
                     Return
                 End If
 
-                If txtNewbc.Text Is "" Then
+                If txtNewbc.Text = "" Then
                     MessageBox.Show("Please enter Value of BC of New Machine", "Error")
                     Return
                 End If
 
-                If txtNewcd.Text Is "" Then
+                If txtNewcd.Text = "" Then
                     MessageBox.Show("Please enter Value of CD of New Machine", "Error")
                     Return
                 End If

@@ -57,10 +57,10 @@ Partial Public Class Rcurve
                 txtSelbd.Text = x3
             Else
 
-                If txtNewbc.Text Is "" Then
+                If txtNewbc.Text = "" Then
                     MessageBox.Show("Please enter BC value of New Machine", "Error")
                     Return
-                ElseIf txtNewcd.Text Is "" Then
+                ElseIf txtNewcd.Text = "" Then
                     MessageBox.Show("Please enter CD value of New Machine", "Error")
                     Return
                 ElseIf CDec(txtNewbc.Text) + CDec(txtNewcd.Text) > 25 Then
